@@ -66,8 +66,12 @@ Namespace SytaVan
 
         Private dicSettings As Dictionary(Of String, String) = Nothing
 
+        ' The menu of the running program, for the zooms.
+        Friend Shared MenuCorrente As CLE__MENU
+
         Public Sub New(ByVal oApp As CLE__APP)
             App = oApp
+            MenuCorrente = Me
         End Sub
 
         Friend Function Db() As CLD__BASE

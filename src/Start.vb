@@ -43,13 +43,7 @@ Public Module Start
         oApp.ErrorLogFile = Path.ChangeExtension(strDbFile, ".log")
         If Impostazione("SO_TYPE") <> "" Then oApp.SO_TYPE = Impostazione("SO_TYPE")
 
-        If Not File.Exists(strDbFile) Then
-            Using stSchema As Stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("SytaVan.SytaVan.sql")
-                Using srSchema As New StreamReader(stSchema)
-                    Call New CLD__BASE(strDbFile).EseguiScript(srSchema.ReadToEnd)
-                End Using
-            End Using
-        End If
+        If Not File.Exists(strDbFile) Then CreaDatabase(strDbFile)
 
         Dim oMenu As New CLE__MENU(oApp)
         Dim frmGser As New FRMCSGSER
@@ -59,5 +53,16 @@ Public Module Start
         End If
         Return frmGser
     End Function
+
+    ''' <summary>
+    ''' Creates the database file from the schema that ships with the program.
+    ''' </summary>
+    Public Sub CreaDatabase(ByVal strDbFile As String)
+        Using stSchema As Stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("SytaVan.SytaVan.sql")
+            Using srSchema As New StreamReader(stSchema)
+                Call New CLD__BASE(strDbFile).EseguiScript(srSchema.ReadToEnd)
+            End Using
+        End Using
+    End Sub
 
 End Module

@@ -174,14 +174,14 @@ Partial Public Class FRMCSLEAD
             Me.edStato.Text = Me.edStato.Text.ToUpper
 
             If Me.edStato.Text = "" Then
-                Me.lbDescodling.Text = ""
+                Me.lbDesstato.Text = ""
                 Exit Sub
             End If
 
             If Not oMenu.ValCodiceDb(edStato.Text, DittaCorrente, "TABSTAT", "S", sDescr, Nothing, "", "", "") Then
-                Me.lbDescodling.Text = ""
+                Me.lbDesstato.Text = ""
             Else
-                Me.lbDescodling.Text = sDescr
+                Me.lbDesstato.Text = sDescr
             End If
 
         Catch ex As Exception

@@ -480,7 +480,7 @@ Partial Public Class FRMCSPIAN
                 End If
                 edOpinc8_Validated(edOpinc8, Nothing)
             Else
-                SOLNONEXCallStandardZoom()
+                NTSCallStandardZoom()
             End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)

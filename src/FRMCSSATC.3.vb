@@ -28,8 +28,8 @@ Partial Public Class FRMCSSATC
             Me.edDataesecFin.NTSSetParam(oMenu, oApp.Tr(Me, 129812078763862069, "a data prevista esecuzione"), True)
             Me.ckSalconC.NTSSetParam(oMenu, oApp.Tr(Me, 129812117928856313, "Non chiuse"), "S", "N")
             Me.ckSalconS.NTSSetParam(oMenu, oApp.Tr(Me, 129812118094841783, "Chiuse"), "S", "N")
-            Me.ckFatturatoN.NTSSetParam(oMenu, oApp.Tr(Me, 129812224327202491, "Sì"), "S", "N")
-            Me.ckFatturatoS.NTSSetParam(oMenu, oApp.Tr(Me, 129812224344390651, "No"), "S", "N")
+            Me.ckFatturatoN.NTSSetParam(oMenu, oApp.Tr(Me, 129812224327202491, "No"), "S", "N")
+            Me.ckFatturatoS.NTSSetParam(oMenu, oApp.Tr(Me, 129812224344390651, "Sì"), "S", "N")
             Me.edCitta.NTSSetParam(oMenu, oApp.Tr(Me, 129812118741607028, "Città"), 50, True)
             ' The province is limited to 2 characters and is upper-cased on Validated.
             Me.edProv.NTSSetParam(oMenu, oApp.Tr(Me, 129812119178122058, "Provincia"), 2, True)

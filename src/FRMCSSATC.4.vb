@@ -145,7 +145,7 @@ Partial Public Class FRMCSSATC
 			oCleGser.strSatcFiltroProv = edProv.Text
 			oCleGser.nSatcFiltroZona = CLN__STD.NTSCInt(edZona.Text)
 			oCleGser.strSatcFiltroCodart = edCodart.Text
-			oCleGser.lSatcFiltroCodprob = CLN__STD.NTSCInt(edCodprob)
+			oCleGser.lSatcFiltroCodprob = CLN__STD.NTSCInt(edCodprob.Text)
 			oCleGser.bSatcFiltroStatusA = ckStatusA.Checked
 			oCleGser.bSatcFiltroStatusS = ckStatusS.Checked
 			oCleGser.bSatcFiltroStatusO = ckStatusO.Checked

@@ -242,8 +242,8 @@ Partial Public Class FRMCSSNNC
         Try
 
             If ckDatchiu.Checked Then
-                GctlSetVisEnab(lbDatchiaIni, False)
-                GctlSetVisEnab(lbDatchiaFin, False)
+                GctlSetVisEnab(lbDatchiuIni, False)
+                GctlSetVisEnab(lbDatchiuFin, False)
                 GctlSetVisEnab(edDatchiuIni, False)
                 GctlSetVisEnab(edDatchiuFin, False)
                 ' Checking the box fills the closing-date range with its widest bounds, 01/01/1900
@@ -258,8 +258,8 @@ Partial Public Class FRMCSSNNC
                 edDatchiuIni.Text = ""
                 edDatchiuFin.Text = ""
 
-                lbDatchiaIni.Enabled = False
-                lbDatchiaFin.Enabled = False
+                lbDatchiuIni.Enabled = False
+                lbDatchiuFin.Enabled = False
                 edDatchiuIni.Enabled = False
                 edDatchiuFin.Enabled = False
 

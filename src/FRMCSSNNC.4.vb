@@ -27,16 +27,16 @@ Partial Public Class FRMCSSNNC
 		 As Boolean
 		Try 
 			
-			If cosa.NTSCDate(edDatchiaIni.Text) > cosa.NTSCDate(edDatchiaFin.Text) Then
+			If CLN__STD.NTSCDate(edDatchiaIni.Text) > CLN__STD.NTSCDate(edDatchiaFin.Text) Then
 				oApp.MsgBoxInfo(oApp.Tr(Me, 129811355554712512, "Attenzione!" & vbCrLf & "La data apertura chiamata iniziale non può essere superiore a quella finale."))
 				' Resets to 01/01/1900 to 31/12/2099, so any valid date then passes.
-				edDatchiaIni.Text = cosa.IntSetDate("01/01/1900")
-				edDatchiaFin.Text = cosa.IntSetDate("31/12/2099")
+				edDatchiaIni.Text = CLN__STD.IntSetDate("01/01/1900")
+				edDatchiaFin.Text = CLN__STD.IntSetDate("31/12/2099")
 				edDatchiaIni.Focus()
 				Return False
 			End If
 			
-			If cosa.NTSCInt(edCodtchiIni.Text) > cosa.NTSCInt(edCodtchiFin.Text) Then
+			If CLN__STD.NTSCInt(edCodtchiIni.Text) > CLN__STD.NTSCInt(edCodtchiFin.Text) Then
 				oApp.MsgBoxInfo(oApp.Tr(Me, 129811355526625496, "Attenzione!" & vbCrLf & "Il tipo chiamata chiamata iniziale non può essere superiore a quello finale."))
 				edCodtchiIni.Text = "0"
 				' PadLeft builds "9999", the largest four-digit call type.
@@ -48,10 +48,10 @@ Partial Public Class FRMCSSNNC
 			' Closing dates are checked only when the closing-date filter is on, so a reversed
 			' range is ignored while it is off.
 			If ckDatchiu.Checked Then
-				If cosa.NTSCDate(edDatchiuIni.Text) > cosa.NTSCDate(edDatchiuFin.Text) Then
+				If CLN__STD.NTSCDate(edDatchiuIni.Text) > CLN__STD.NTSCDate(edDatchiuFin.Text) Then
 					oApp.MsgBoxInfo(oApp.Tr(Me, 129811356324898336, "Attenzione!" & vbCrLf & "La data chiusura chiamata iniziale non può essere superiore a quella finale."))
-					edDatchiuIni.Text = cosa.IntSetDate("01/01/1900")
-					edDatchiuFin.Text = cosa.IntSetDate("31/12/2099")
+					edDatchiuIni.Text = CLN__STD.IntSetDate("01/01/1900")
+					edDatchiuFin.Text = CLN__STD.IntSetDate("31/12/2099")
 					edDatchiuIni.Focus()
 					Return False
 				End If
@@ -59,7 +59,7 @@ Partial Public Class FRMCSSNNC
 			
 			' The work-order range is checked only when open work orders are included.
 			If ckApcommS.Checked Then
-				If cosa.NTSCInt(edCommecaIni.Text) > cosa.NTSCInt(edCommecaFin.Text) Then
+				If CLN__STD.NTSCInt(edCommecaIni.Text) > CLN__STD.NTSCInt(edCommecaFin.Text) Then
 					oApp.MsgBoxInfo(oApp.Tr(Me, 129811356774134336, "Attenzione!" & vbCrLf & "La commessa iniziale non può essere superiore a quella finale."))
 					edCommecaIni.Text = "0"
 					' PadLeft builds "999999999", nine digits.
@@ -71,7 +71,7 @@ Partial Public Class FRMCSSNNC
 			
 			Return True
 		Catch EX As Exception
-			Dim Desc As String = cosa.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
+			Dim Desc As String = CLN__STD.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
 		End Try
 	End Function
 	
@@ -136,7 +136,7 @@ Partial Public Class FRMCSSNNC
 			End If
 			
 			' A zero counts as no call type, so the flag with all four fields at zero is rejected.
-			If ckEsclTchi.Checked And cosa.NTSCInt(edEsclTchi1.Text) = 0 And cosa.NTSCInt(edEsclTchi2.Text) = 0 And cosa.NTSCInt(edEsclTchi3.Text) = 0 And cosa.NTSCInt(edEsclTchi4.Text) = 0 Then
+			If ckEsclTchi.Checked And CLN__STD.NTSCInt(edEsclTchi1.Text) = 0 And CLN__STD.NTSCInt(edEsclTchi2.Text) = 0 And CLN__STD.NTSCInt(edEsclTchi3.Text) = 0 And CLN__STD.NTSCInt(edEsclTchi4.Text) = 0 Then
 				oApp.MsgBoxInfo(oApp.Tr(Me, 130112716075701585, "Attenzione!" & vbCrLf & "Indicare almeno un tipo chiamata da escludere se attivo il flag 'Escludi tipi chiamata'."))
 				edEsclTchi1.Focus()
 				Return False
@@ -151,7 +151,7 @@ Partial Public Class FRMCSSNNC
 			
 			Return True
 		Catch EX As Exception
-			Dim strError As String = cosa.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
+			Dim strError As String = CLN__STD.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
 		End Try
 	End Function
 	
@@ -206,7 +206,7 @@ Partial Public Class FRMCSSNNC
 			End If
 			ActiveControl.Focus()
 		Catch EX As Exception
-			strError = cosa.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
+			strError = CLN__STD.GestError(EX, Me, "", oApp.InfoError, oApp.ErrorLogFile)
 		End Try
 	End Sub
 End Class

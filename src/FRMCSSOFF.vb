@@ -268,7 +268,7 @@ Partial Public Class FRMCSSOFF
                 lbDescodoppo.Text = ""
                 Exit Sub
             End If
-            If oMenu.ValCodiceDb(edCodoppo.Text, DittaCorrente, "OOPORTUN", "N", KeyCod, Nothing, "", "", "") = False Then
+            If oMenu.ValCodiceDb(edCodoppo.Text, DittaCorrente, "OPPORTUN", "N", KeyCod, Nothing, "", "", "") = False Then
                 If Not bOnLoading Then
                     oApp.MsgBoxInfo(Me.oApp.Tr(Me, 129814615565597325, "Attenzione!" & vbCrLf _
                                     & "ID Opportunità inesistente."))

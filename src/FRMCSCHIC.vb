@@ -78,6 +78,7 @@ Partial Public Class FRMCSCHIC
                 strDescrizione = ""
             Else
                 edCodmsos.Text = nCodice.ToString
+                lbDescodmsos.Text = strDescrizione
             End If
 
             edDatchiu.Text = Now.ToShortDateString

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' The operators associated with a lead (opened by FRMCSLEAD from cmdAcclead): lists them, adds an
-''' operator of OPERAT or removes one, and on OK writes the list through the entity.
+''' The operator associated with a lead (opened by FRMCSLEAD from cmdAcclead): shows the login of the
+''' lead's operator and, on OK, associates the lead with the operator of the login entered.
 ''' </summary>
 Partial Public Class FRMCSACCL
 
@@ -11,7 +11,6 @@ Partial Public Class FRMCSACCL
     Public oCleGser As CLECSGSER
     Public oCallParams As CLE__CLDP
     Public lCodlead As Integer = 0
-    Public dttAcclead As DataTable = Nothing
 #End Region
 
 #Region "Inizializzazione"
@@ -39,15 +38,8 @@ Partial Public Class FRMCSACCL
     Public Overridable Sub InitControls()
         InitControlsBeginEndInit(Me, False)
         Try
-            edOpnome.NTSSetParam(oMenu, oApp.Tr(Me, 134110000000000001, "Operatore"), 20, True)
-            DirectCast(edOpnome, NTSTextBox).NTSSetParamZoom("ZOOMOPERAT")
-
-            grvAccl.NTSSetParam(oMenu, "Griglia Operatori associati")
-            acl_opnome.NTSSetParamSTR(oMenu, oApp.Tr(Me, 134110000000000002, "Operatore"), 0, True)
-            xx_opnome.NTSSetParamSTR(oMenu, oApp.Tr(Me, 134110000000000003, "Descrizione"), 0, True)
-            grvAccl.NTSAllowInsert = False
-            grvAccl.NTSAllowUpdate = False
-            grvAccl.NTSAllowDelete = False
+            edAcclead.NTSSetParam(oMenu, oApp.Tr(Me, 134110000000000001, "Operatore associato"), 20, True)
+            DirectCast(edAcclead, NTSTextBox).NTSSetParamZoom("ZOOMOPERAT")
 
             NTSScriptExec("InitControls", Me, Nothing)
         Catch ex As Exception
@@ -60,21 +52,29 @@ Partial Public Class FRMCSACCL
 #Region "Eventi Form"
     Public Overridable Sub FRMCSACCL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dttLead As New DataTable
+        Dim dttOrganig As New DataTable
         Try
             InitControls()
 
-            If oMenu.ValCodiceDb(lCodlead.ToString, DittaCorrente, "LEADS", "N", "", dttLead, "", "", "") Then
-                lbDescodlead.Text = oApp.Tr(Me, 134110000000000004, "ID LEAD") & " --> '" & lCodlead.ToString & "' - " & NTSCStr(dttLead.Rows(0)("le_descr1"))
+            If Not oMenu.ValCodiceDb(lCodlead.ToString, DittaCorrente, "LEADS", "N", "", dttLead, "", "", "") Then
+                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000002, "Attenzione!" & vbCrLf & "Lead inesistente."))
+                Me.Close()
+                Return
             End If
+            lbDescodlead.Text = oApp.Tr(Me, 134110000000000003, "ID LEAD") & " --> '" & lCodlead.ToString & "' - " & NTSCStr(dttLead.Rows(0)!le_descr1)
 
-            If Not oCleGser.RitornaAcclead(lCodlead, dttAcclead) Then Return
-            grAccl.DataSource = dttAcclead
+            ' The lead's operator (le_opinc) is shown by its login.
+            If NTSCInt(dttLead.Rows(0)!le_opinc) <> 0 AndAlso oCleGser.RitornaOrganig(NTSCInt(dttLead.Rows(0)!le_opinc), dttOrganig) Then
+                edAcclead.Text = NTSCStr(dttOrganig.Rows(0)!og_coperat)
+                edAcclead_Validated(edAcclead, Nothing)
+            End If
 
             GctlSetRoules()
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         Finally
             dttLead.Dispose()
+            dttOrganig.Dispose()
         End Try
     End Sub
 
@@ -91,60 +91,20 @@ Partial Public Class FRMCSACCL
 #End Region
 
 #Region "Eventi Controlli"
-    Public Overridable Sub edOpnome_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edOpnome.Validated
+    Public Overridable Sub edAcclead_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edAcclead.Validated
         Dim strDescr As String = ""
         Try
-            If edOpnome.Text.Trim = "" Then
-                lbDesopnome.Text = ""
+            If edAcclead.Text.Trim = "" Then
+                lbDesacclead.Text = ""
                 Exit Sub
             End If
-            If Not oMenu.ValCodiceDb(edOpnome.Text.Trim, DittaCorrente, "OPERAT", "S", strDescr, Nothing, "", "", "") Then
-                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000005, "Attenzione!" & vbCrLf & "Operatore inesistente."))
-                edOpnome.Text = ""
-                lbDesopnome.Text = ""
-                edOpnome.Focus()
+            If Not oMenu.ValCodiceDb(edAcclead.Text.Trim, DittaCorrente, "OPERAT", "S", strDescr, Nothing, "", "", "") Then
+                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000004, "Attenzione!" & vbCrLf & "Indicare un operatore associato valido."))
+                edAcclead.Text = edAcclead.OldEditValue.ToString
+                edAcclead.Focus()
                 Exit Sub
             End If
-            lbDesopnome.Text = strDescr
-        Catch ex As Exception
-            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
-        End Try
-    End Sub
-
-    Public Overridable Sub cmdAggiungi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAggiungi.Click
-        Dim strOpnome As String = ""
-        Dim strDescr As String = ""
-        Dim drAcclead As DataRow = Nothing
-        Try
-            ValidaLastControl()
-            strOpnome = edOpnome.Text.Trim
-            If strOpnome = "" OrElse Not oMenu.ValCodiceDb(strOpnome, DittaCorrente, "OPERAT", "S", strDescr, Nothing, "", "", "") Then
-                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000006, "Attenzione!" & vbCrLf & "Indicare un operatore associato valido."))
-                edOpnome.Focus()
-                Exit Sub
-            End If
-            If dttAcclead.Select("acl_opnome = " & CStrSQL(strOpnome)).Length > 0 Then
-                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000007, "Attenzione!" & vbCrLf & "Operatore già associato al lead."))
-                Exit Sub
-            End If
-            drAcclead = dttAcclead.NewRow
-            drAcclead!acl_opnome = strOpnome
-            drAcclead!xx_opnome = strDescr
-            dttAcclead.Rows.Add(drAcclead)
-            edOpnome.Text = ""
-            lbDesopnome.Text = ""
-        Catch ex As Exception
-            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
-        End Try
-    End Sub
-
-    Public Overridable Sub cmdRimuovi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRimuovi.Click
-        Dim drAcclead As DataRow = Nothing
-        Try
-            ' The row leaves the table, so the list handed to the entity on OK no longer holds it.
-            drAcclead = grvAccl.NTSGetCurrentDataRow()
-            If drAcclead Is Nothing Then Exit Sub
-            dttAcclead.Rows.Remove(drAcclead)
+            lbDesacclead.Text = strDescr
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -152,7 +112,14 @@ Partial Public Class FRMCSACCL
 
     Public Overridable Sub cmdOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOk.Click
         Try
-            If Not oCleGser.SalvaAcclead(lCodlead, dttAcclead) Then Exit Sub
+            ValidaLastControl()
+            ' A blank login leaves the lead with no operator.
+            If edAcclead.Text.Trim <> "" AndAlso Not oMenu.ValCodiceDb(edAcclead.Text.Trim, DittaCorrente, "OPERAT", "S", "", Nothing, "", "", "") Then
+                oApp.MsgBoxInfo(oApp.Tr(Me, 134110000000000004, "Attenzione!" & vbCrLf & "Indicare un operatore associato valido."))
+                edAcclead.Focus()
+                Exit Sub
+            End If
+            If Not oCleGser.AggiornaAcclead(lCodlead, edAcclead.Text.Trim) Then Exit Sub
             Me.Close()
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)

@@ -149,11 +149,6 @@ Public Class CLDCSGSER
         Return NTSCInt(ExecuteScalar("SELECT EXISTS (SELECT 1 " & strFromWhere & ")", oPar)) <> 0
     End Function
 
-    Private Shared Function DataONull(ByVal strData As String) As Object
-        If NTSCStr(strData).Trim = "" Then Return Nothing
-        Return NTSCDate(strData)
-    End Function
-
 #End Region
 
 #Region "Visibilità leads"
@@ -263,10 +258,6 @@ Public Class CLDCSGSER
         Dim c As New CondizioniSQL
         AggiungiElenco(c, "L.le_codlead", ComeOggetti(lCodici))
         Return OpenRecordset(ColonneLeads() & SQL_FROM_LEADS & c.Where & " ORDER BY L.le_codlead", "DATI", c.Parametri)
-    End Function
-
-    Public Function RitornaLead(ByVal lCodlead As Integer) As DataTable
-        Return OpenRecordset("SELECT * FROM LEADS WHERE le_codlead = ?", "LEADS", lCodlead)
     End Function
 
     ' Where a lead is used, as the names the delete message shows.

@@ -51,13 +51,13 @@ Partial Public Class FRMCSGSER
       '-- apertura form ordini/offerte clienti
       '-------------------------------------------
       sParametri = "APRI;" & _
-                   Right("".PadLeft(4, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_anno")), 4) & _
+                   Microsoft.VisualBasic.Right("".PadLeft(4, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_anno")), 4) & _
                    ";" & _
                    CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_serie")) & _
                    ";" & _
-                   Right("".PadLeft(9, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_numord")), 9) & _
+                   Microsoft.VisualBasic.Right("".PadLeft(9, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_numord")), 9) & _
                    ";" & _
-                   Right("".PadLeft(9, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_vers")), 9) & _
+                   Microsoft.VisualBasic.Right("".PadLeft(9, "0"c) & CLN__STD.NTSCStr(grvToff.NTSGetCurrentDataRow().Item("td_vers")), 9) & _
                    ";"
 
       ' Both modal flags follow tlbNoModal, so the editor opens as a dialog unless the no-modal

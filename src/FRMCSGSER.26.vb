@@ -84,6 +84,7 @@ Partial Public Class FRMCSGSER
             ' Paired flags such as FiltroRmaN and FiltroRmaS are separate keys, so any combination
             ' of the two is kept as it was, including both off.
             oMenu.SaveSettingBus("BSCSSNNC", "RECENT", ".", "FiltroApcommN", NTSCStr(IIf(oCleGser.bSnncFiltroApcommN, "-1", "0")), " ", "NS.", "...", "...")
+            oMenu.SaveSettingBus("BSCSSNNC", "RECENT", ".", "FiltroApcommS", NTSCStr(IIf(oCleGser.bSnncFiltroApcommS, "-1", "0")), " ", "NS.", "...", "...")
             oMenu.SaveSettingBus("BSCSSNNC", "RECENT", ".", "FiltroCommecaini", NTSCStr(oCleGser.lSnncFiltroCommecaIni), " ", "NS.", "...", "...")
             oMenu.SaveSettingBus("BSCSSNNC", "RECENT", ".", "FiltroCommecafin", NTSCStr(oCleGser.lSnncFiltroCommecaFin), " ", "NS.", "...", "...")
             oMenu.SaveSettingBus("BSCSSNNC", "RECENT", ".", "FiltroRmaN", NTSCStr(IIf(oCleGser.bSnncFiltroRmaN, "-1", "0")), " ", "NS.", "...", "...")

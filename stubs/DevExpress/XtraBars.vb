@@ -266,6 +266,17 @@ Namespace DevExpress.XtraBars
             Dim btn As ToolStripButton = TryCast(v, ToolStripButton)
             If btn IsNot Nothing Then btn.Checked = Spuntato()
             If bToolTip Then v.ToolTipText = strCaption & If(oShortcut Is Nothing, "", " (" & oShortcut.Testo & ")")
+            If v.Owner IsNot Nothing AndAlso Not TypeOf v.Owner Is ToolStripDropDown Then Dimensiona(v.Owner)
+        End Sub
+
+        ''' <summary>Gives the entries of a bar the size of their content and lays the bar out again
+        ''' (Mono keeps stale sizes for entries changed or added while the bar is shown).</summary>
+        Friend Shared Sub Dimensiona(ByVal ts As ToolStrip)
+            For Each v As ToolStripItem In ts.Items
+                v.Size = v.GetPreferredSize(Size.Empty)
+            Next
+            ts.PerformLayout()
+            If ts.Parent IsNot Nothing Then ts.Parent.PerformLayout()
         End Sub
 
         Friend Sub AggiornaVoci()
@@ -411,7 +422,7 @@ Namespace DevExpress.XtraBars
                 SvuotaVoci(cmsUltimo.Items)
                 cmsUltimo.Dispose()
             End If
-            cmsUltimo = New ContextMenuStrip
+            cmsUltimo = New ContextMenuStrip With {.Font = ctl.Font}
             RiempiVoci(cmsUltimo.Items, oItemLinks, True)
             cmsUltimo.Show(ctl, pt)
         End Sub
@@ -484,6 +495,7 @@ Namespace DevExpress.XtraBars
             tsBarra.SuspendLayout()
             BarItem.RiempiVoci(tsBarra.Items, oItemLinks, False)
             tsBarra.ResumeLayout()
+            BarItem.Dimensiona(tsBarra)
         End Sub
     End Class
 

@@ -141,16 +141,17 @@ Namespace DevExpress.XtraEditors
             strTestoIngresso = Text
         End Sub
 
+        ' The hosted control is validated when the focus leaves it (nothing inside the editor takes
+        ' the focus: its button doesn't), before the focus has moved on Mono.
         Private Sub EditorValidated(ByVal sender As Object, ByVal e As EventArgs)
-            ' Focus moving inside the editor (to its button, or to itself) is not leaving it.
-            If bInModifica AndAlso Not ContainsFocus Then Valida()
+            If bInModifica Then Valida(False)
         End Sub
 
         ''' <summary>Checks the value (ControllaValore), then raises Validated and, when the text differs
         ''' from the one the editor was entered with, ValidatoCambiato. Runs when the user leaves an
-        ''' editor he entered, and when the form validates the focused editor.</summary>
-        Friend Sub Valida()
-            If Not bInModifica Then Return
+        ''' editor he entered (bResta False), and when the form validates the editor that keeps the
+        ''' focus (bResta True: a later leave validates it again).</summary>
+        Friend Sub Valida(ByVal bResta As Boolean)
             ControllaValore()
             bSollevaValidazione = True
             Try
@@ -160,7 +161,7 @@ Namespace DevExpress.XtraEditors
                 bSollevaValidazione = False
             End Try
             Dim bCambiato As Boolean = (Text <> strTestoIngresso)
-            bInModifica = ContainsFocus
+            bInModifica = bResta
             oOldEditValue = EditValue
             strTestoIngresso = Text
             If bCambiato Then OnValidatoCambiato(EventArgs.Empty)
@@ -229,6 +230,8 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             btnEditor = New SimpleButton With {.Text = "...", .Dock = DockStyle.Right, .Width = 20, .TabStop = False, .Visible = False}
+            ' Pressing the button leaves the focus in the text.
+            btnEditor.NonSelezionabile()
             AddHandler btnEditor.Click, Sub(s, e) OnPulsanteClick()
             Controls.Add(btnEditor)
             ctlInterno.BringToFront()
@@ -466,6 +469,10 @@ Namespace DevExpress.XtraEditors
             AddHandler oAppearance.Cambiato, AddressOf ApplicaAppearance
         End Sub
 
+        Friend Sub NonSelezionabile()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+
         Private Sub ApplicaAppearance(ByVal sender As Object, ByVal e As EventArgs)
             Dim fn As Font = oAppearance.FontUsato
             If fn IsNot Nothing Then Font = fn
@@ -616,6 +623,12 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ' A layout held back by the designer (ResumeLayout(False)) is done when the panel is shown.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            PerformLayout()
         End Sub
 
         Public ReadOnly Property Appearance As AppearanceObject

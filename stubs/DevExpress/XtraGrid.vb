@@ -73,9 +73,8 @@ Namespace DevExpress.XtraGrid
                 .StandardTab = True
             End With
             AddHandler dgvDati.CellFormatting, AddressOf DatiCellFormatting
-            AddHandler dgvDati.CellParsing, AddressOf DatiCellParsing
-            AddHandler dgvDati.CurrentCellDirtyStateChanged, AddressOf DatiDirtyStateChanged
-            AddHandler dgvDati.CellValueChanged, AddressOf DatiCellValueChanged
+            AddHandler dgvDati.CellPainting, AddressOf DatiCellPainting
+            AddHandler dgvDati.CellMouseClick, AddressOf DatiCellMouseClick
             AddHandler dgvDati.DataError, Sub(s, e) e.ThrowException = False
             AddHandler dgvDati.MouseDown, AddressOf DatiMouseDown
             AddHandler dgvDati.MouseUp, AddressOf DatiMouseUp
@@ -108,6 +107,7 @@ Namespace DevExpress.XtraGrid
                 Return oDataSource
             End Get
             Set(ByVal value As Object)
+                If bsDati IsNot Nothing Then RemoveHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
                 oDataSource = value
                 If value Is Nothing Then
                     bsDati = Nothing
@@ -117,9 +117,21 @@ Namespace DevExpress.XtraGrid
                     bsInterno.DataSource = value
                     bsDati = bsInterno
                 End If
-                dgvDati.DataSource = bsDati
+                If bsDati IsNot Nothing Then AddHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
+                Collega()
             End Set
         End Property
+
+        ''' <summary>Binds the DataGridView again, so its columns find their fields in the rows now shown.</summary>
+        Private Sub Collega()
+            dgvDati.DataSource = Nothing
+            dgvDati.DataSource = bsDati
+        End Sub
+
+        ' The BindingSource shown now holds other rows (another table): bind them.
+        Private Sub DatiCambiati(ByVal sender As Object, ByVal e As EventArgs)
+            Collega()
+        End Sub
 
         Public Property MainView As BaseView
             Get
@@ -191,23 +203,20 @@ Namespace DevExpress.XtraGrid
                 Dim gv As GridView = TryCast(vw, GridView)
                 Dim bAutoWidth As Boolean = gv IsNot Nothing AndAlso gv.OptionsView.ColumnAutoWidth
                 Dim bVistaModificabile As Boolean = vw.ConsenteModifica
+                ' The text needs a row a bit taller than one line of the font.
+                Dim nAltezzaMinima As Integer = Font.Height + 7
                 Dim lstVisibili As List(Of GridColumn) = vw.Columns.lstColonne.Where(Function(c) c.Visible).ToList
                 Dim lstOrdinate As List(Of GridColumn) = lstVisibili.OrderBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex)).ThenBy(Function(c) lstVisibili.IndexOf(c)).ToList
                 For Each col As GridColumn In lstOrdinate
-                    Dim dgc As DataGridViewColumn
-                    If col.IsCheck Then
-                        dgc = New DataGridViewCheckBoxColumn With {.ThreeState = False}
-                    Else
-                        Dim tc As New DataGridViewTextBoxColumn
-                        If col.LunghezzaMassima > 0 Then tc.MaxInputLength = col.LunghezzaMassima
-                        dgc = tc
-                    End If
+                    ' A check column is drawn and toggled here (see DatiCellPainting and Commuta).
+                    Dim dgc As New DataGridViewTextBoxColumn
+                    If col.LunghezzaMassima > 0 Then dgc.MaxInputLength = col.LunghezzaMassima
                     dgc.Name = If(col.Name <> "", col.Name, col.FieldName)
                     dgc.DataPropertyName = col.FieldName
                     dgc.HeaderText = col.Caption
                     dgc.Tag = col
                     dgc.SortMode = If(col.OptionsColumn.AllowSort = DefaultBoolean.False, DataGridViewColumnSortMode.NotSortable, DataGridViewColumnSortMode.Automatic)
-                    dgc.ReadOnly = Not (bVistaModificabile AndAlso col.ConsenteModifica)
+                    dgc.ReadOnly = col.IsCheck OrElse Not (bVistaModificabile AndAlso col.ConsenteModifica)
                     If Not bAutoWidth Then dgc.Width = 100
                     If col.IsMemo OrElse col.AppearanceCell.TextOptions.WordWrap = WordWrap.Wrap Then dgc.DefaultCellStyle.WrapMode = DataGridViewTriState.True
                     If col.AllineaADestra Then dgc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -218,7 +227,7 @@ Namespace DevExpress.XtraGrid
                 dgvDati.AllowUserToDeleteRows = vw.ConsenteCancellazione
                 dgvDati.ReadOnly = False
                 If gv IsNot Nothing Then
-                    If gv.RowHeight > 0 Then dgvDati.RowTemplate.Height = Math.Max(gv.RowHeight, gv.AltezzaMinimaRiga)
+                    dgvDati.RowTemplate.Height = Math.Max(nAltezzaMinima, Math.Max(gv.RowHeight, gv.AltezzaMinimaRiga))
                     dgvDati.AllowUserToResizeRows = gv.OptionsCustomization.AllowRowSizing
                     If gv.OptionsSelection.EnableAppearanceFocusedRow Then
                         dgvDati.DefaultCellStyle.SelectionBackColor = SystemColors.Highlight
@@ -261,7 +270,7 @@ Namespace DevExpress.XtraGrid
             Dim col As GridColumn = ColonnaDi(e.ColumnIndex)
             If col Is Nothing Then Return
             If col.IsCheck Then
-                e.Value = Valori.StessoValore(e.Value, col.ValoreCheck)
+                e.Value = ""
                 e.FormattingApplied = True
             Else
                 Dim oTesto As Object = col.TestoCella(e.Value)
@@ -281,29 +290,35 @@ Namespace DevExpress.XtraGrid
             End If
         End Sub
 
-        Private Sub DatiCellParsing(ByVal sender As Object, ByVal e As DataGridViewCellParsingEventArgs)
+        ' A check cell: a box, checked when the value is the column's check value.
+        Private Sub DatiCellPainting(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs)
+            If e.RowIndex < 0 Then Return
             Dim col As GridColumn = ColonnaDi(e.ColumnIndex)
             If col Is Nothing OrElse Not col.IsCheck Then Return
-            Dim bSpuntato As Boolean = False
-            If TypeOf e.Value Is Boolean Then
-                bSpuntato = CBool(e.Value)
-            ElseIf TypeOf e.Value Is CheckState Then
-                bSpuntato = CType(e.Value, CheckState) = CheckState.Checked
-            End If
-            e.Value = If(bSpuntato, col.ValoreCheck, col.ValoreUnCheck)
-            e.ParsingApplied = True
+            e.PaintBackground(e.ClipBounds, True)
+            Dim nLato As Integer = Math.Max(0, Math.Min(13, Math.Min(e.CellBounds.Width, e.CellBounds.Height) - 4))
+            Dim rc As New Rectangle(e.CellBounds.X + (e.CellBounds.Width - nLato) \ 2, e.CellBounds.Y + (e.CellBounds.Height - nLato) \ 2, nLato, nLato)
+            Dim bSpuntato As Boolean = Valori.StessoValore(e.Value, col.ValoreCheck)
+            If nLato > 0 Then ControlPaint.DrawCheckBox(e.Graphics, rc, If(bSpuntato, ButtonState.Checked, ButtonState.Normal) Or ButtonState.Flat)
+            e.Handled = True
         End Sub
 
-        ' A check cell takes its new value at once, and the row is written to the data.
-        Private Sub DatiDirtyStateChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If dgvDati.IsCurrentCellDirty AndAlso TypeOf dgvDati.CurrentCell Is DataGridViewCheckBoxCell Then
-                dgvDati.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            End If
+        Private Function CheckModificabile(ByVal col As GridColumn) As Boolean
+            Dim vw As ColumnView = TryCast(oMainView, ColumnView)
+            Return col IsNot Nothing AndAlso col.IsCheck AndAlso vw IsNot Nothing AndAlso vw.ConsenteModifica AndAlso col.ConsenteModifica
+        End Function
+
+        ''' <summary>Toggles a check cell the user may change: the row gets the check or uncheck value.</summary>
+        Private Sub Commuta(ByVal nRiga As Integer, ByVal nColonna As Integer)
+            Dim col As GridColumn = ColonnaDi(nColonna)
+            Dim dr As DataRow = RigaDi(nRiga)
+            If Not CheckModificabile(col) OrElse dr Is Nothing OrElse Not dr.Table.Columns.Contains(col.FieldName) Then Return
+            dr(col.FieldName) = If(Valori.StessoValore(dr(col.FieldName), col.ValoreCheck), col.ValoreUnCheck, col.ValoreCheck)
+            dgvDati.InvalidateCell(nColonna, nRiga)
         End Sub
 
-        Private Sub DatiCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-            If e.RowIndex < 0 OrElse bsDati Is Nothing Then Return
-            If TypeOf dgvDati.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then bsDati.EndEdit()
+        Private Sub DatiCellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+            If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then Commuta(e.RowIndex, e.ColumnIndex)
         End Sub
 #End Region
 
@@ -319,6 +334,12 @@ Namespace DevExpress.XtraGrid
         Private Sub DatiKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             If e.KeyCode = Keys.Enter AndAlso bInvioInoltrato Then Return
             OnKeyDown(e)
+            If Not e.Handled AndAlso e.KeyCode = Keys.Space AndAlso e.Modifiers = Keys.None AndAlso dgvDati.CurrentCell IsNot Nothing Then
+                If CheckModificabile(ColonnaDi(dgvDati.CurrentCell.ColumnIndex)) Then
+                    Commuta(dgvDati.CurrentCell.RowIndex, dgvDati.CurrentCell.ColumnIndex)
+                    e.Handled = True
+                End If
+            End If
         End Sub
 
         Private Sub DatiMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)

@@ -154,6 +154,12 @@ Namespace DevExpress.XtraTab
             Return MyBase.ProcessMnemonic(charCode)
         End Function
 
+        ' A layout held back by the designer (ResumeLayout(False)) is done when the control is shown.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            PerformLayout()
+        End Sub
+
         Protected Overrides Sub OnFontChanged(ByVal e As EventArgs)
             MyBase.OnFontChanged(e)
             AggiornaPagine()

@@ -93,8 +93,8 @@ Namespace SytaVan
 #End Region
 
 #Region "Validazione e zoom"
-        ''' <summary>The innermost control with the focus inside ctrlParent, taken as the editor that
-        ''' hosts it; Nothing when the focus is elsewhere.</summary>
+        ''' <summary>The control with the focus inside ctrlParent (the innermost one); Nothing when the
+        ''' focus is elsewhere.</summary>
         Public Function NTSFindControlFocused(ByVal ctrlParent As Control) As Control
             If ctrlParent Is Nothing OrElse Not ctrlParent.ContainsFocus Then Return Nothing
             Dim ctl As Control = ctrlParent
@@ -108,23 +108,30 @@ Namespace SytaVan
                 Next
                 If ctlFiglio Is Nothing Then Exit Do
                 ctl = ctlFiglio
-                ' An editor (or a grid) stands for the native control it hosts.
-                If TypeOf ctl Is BaseControl OrElse TypeOf ctl Is DevExpress.XtraGrid.GridControl Then Exit Do
             Loop
             If ctl Is ctrlParent Then Return Nothing
             Return ctl
         End Function
 
+        ''' <summary>The editor a control belongs to (itself or the editor hosting it).</summary>
+        Private Function EditorDi(ByVal ctl As Control) As BaseEdit
+            Do While ctl IsNot Nothing AndAlso ctl IsNot Me
+                If TypeOf ctl Is BaseEdit Then Return CType(ctl, BaseEdit)
+                ctl = ctl.Parent
+            Loop
+            Return Nothing
+        End Function
+
         ''' <summary>The NTS text box with the focus, which a zoom works on; Nothing when none.</summary>
         Public Function NTSFindControlForZoom() As Control
-            Return TryCast(NTSFindControlFocused(Me), NTSTextBox)
+            Return TryCast(EditorDi(NTSFindControlFocused(Me)), NTSTextBox)
         End Function
 
         ''' <summary>Validates the editor that has the focus, so its Validated handler runs before the
         ''' form reads its value (as when the user leaves it).</summary>
         Public Sub ValidaLastControl()
-            Dim ed As BaseEdit = TryCast(NTSFindControlFocused(Me), BaseEdit)
-            If ed IsNot Nothing Then ed.Valida()
+            Dim ed As BaseEdit = EditorDi(NTSFindControlFocused(Me))
+            If ed IsNot Nothing Then ed.Valida(True)
         End Sub
 
         ''' <summary>Prepares a zoom with the text of the field: the pick lists here open on the code
@@ -148,7 +155,7 @@ Namespace SytaVan
             Else
                 Return
             End If
-            ed.Valida()
+            ed.Valida(ed.ContainsFocus)
         End Sub
 
         ''' <summary>Raises the form's KeyDown for a key, as if pressed (the zoom button of a text box).</summary>

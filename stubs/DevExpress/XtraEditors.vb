@@ -141,10 +141,15 @@ Namespace DevExpress.XtraEditors
             strTestoIngresso = Text
         End Sub
 
-        ' The hosted control is validated when the focus leaves it (nothing inside the editor takes
-        ' the focus: its button doesn't), before the focus has moved on Mono.
+        ' The hosted control is validated when the focus leaves it (nothing else inside the editor
+        ' takes the focus: its button doesn't). Focus() on the editor itself while its hosted control
+        ' has the focus is not leaving it: Mono validates the hosted control then too, with the editor
+        ' already set as the active control.
         Private Sub EditorValidated(ByVal sender As Object, ByVal e As EventArgs)
-            If bInModifica Then Valida(False)
+            If Not bInModifica Then Return
+            Dim cc As ContainerControl = TryCast(GetContainerControl(), ContainerControl)
+            If cc IsNot Nothing AndAlso cc.ActiveControl Is Me Then Return
+            Valida(False)
         End Sub
 
         ''' <summary>Checks the value (ControllaValore), then raises Validated and, when the text differs

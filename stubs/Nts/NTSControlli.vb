@@ -196,7 +196,7 @@ Namespace SytaVan
                 Return MyBase.Text
             End Get
             Set(ByVal value As String)
-                Dim d As Decimal? = Numero(If(value, ""))
+                Dim d As Decimal? = If(value Is Nothing OrElse value.Trim = "", Nothing, Numero(value))
                 If d.HasValue AndAlso strFormat <> "" Then
                     MyBase.Text = Formatta(d.Value)
                 Else

@@ -299,6 +299,10 @@ Public Class CLDCSGSER
         Return NTSCInt(ExecuteScalar("SELECT og_progr FROM ORGANIG WHERE og_tipork = 'I' AND og_coperat = ? ORDER BY og_progr LIMIT 1", strOpnome))
     End Function
 
+    Public Function AggiornaOperatoreLead(ByVal lCodlead As Integer, ByVal lOpinc As Integer) As Integer
+        Return Execute("UPDATE LEADS SET le_opinc = ? WHERE le_codlead = ?", lOpinc, lCodlead)
+    End Function
+
     Public Function InserisciLead(ByVal oValori As Object()) As Integer
         Return Execute("INSERT INTO LEADS (" & SQL_COLONNE_SCRITTURA_LEAD & ", le_opinc, le_codlead) VALUES (" &
                        String.Join(", ", Enumerable.Repeat("?", oValori.Length).ToArray) & ")", oValori)

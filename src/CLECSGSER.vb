@@ -887,6 +887,29 @@ Public Class CLECSGSER
         End Try
     End Function
 
+    ' The operator associated with a lead (FRMCSACCL): le_opinc = the internal operator of the login,
+    ' 0 when the login is blank.
+    Public Function AggiornaAcclead(ByVal lCodlead As Integer, ByVal strAcclead As String) As Boolean
+        Try
+            Dim lOpinc As Integer = 0
+            If NTSCStr(strAcclead).Trim <> "" Then
+                lOpinc = oCldGser.RitornaOperatoreDaLogin(NTSCStr(strAcclead).Trim)
+                If lOpinc = 0 Then
+                    Segnala(oApp.Tr(Me, 134100000000000010, "Attenzione!" & vbCrLf & "L'operatore |" & NTSCStr(strAcclead).Trim & "| non è un operatore interno dell'organigramma."))
+                    Return False
+                End If
+            End If
+            If oCldGser.AggiornaOperatoreLead(lCodlead, lOpinc) = 0 Then
+                Segnala(oApp.Tr(Me, 134100000000000006, "Attenzione!" & vbCrLf & "Lead |" & lCodlead.ToString & "| inesistente."))
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            GestisciErrore(ex)
+            Return False
+        End Try
+    End Function
+
     ' Deletes the lead with its contacts and extra fields.
     Public Function CancellaLead(ByVal lCodlead As Integer) As Boolean
         Try

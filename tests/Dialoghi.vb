@@ -37,6 +37,7 @@ Public Module Dialoghi
               "(2025, 1, ?, ?, 1, 11, 21, 'Offerta caldaia', 1, 5), (2025, 2, ?, ?, 2, 0, 0, 'Offerta manutenzione', 2, 6)",
               New Date(2025, 12, 3), New Date(2026, 1, 3), New Date(2025, 12, 7), New Date(2026, 1, 7))
         b.Sql("INSERT INTO CALENDARIO VALUES (1, 1, ?, 8), (2, 2, ?, 6)", New Date(2025, 12, 16), New Date(2025, 12, 17))
+        b.Sql("INSERT INTO NUMERAT (nu_tipo, nu_serie, nu_anno, nu_numero) VALUES ('OG', ' ', 0, 10), ('C8', ' ', 0, 3)")
     End Sub
 
     ''' <summary>Creates dialog T as its caller does (NTSNewFormModal, Init, InitEntity), lets the caller
@@ -64,11 +65,19 @@ Public Module Dialoghi
     ''' closed if the answer leaves it open, and a failure in the answer is kept for Verifica.</summary>
     Public Sub Rispondi(ByVal strDialogo As String, ByVal azione As Action(Of Object))
         Dim tmr As New Timer With {.Interval = 50}
+        Dim bVisto As Boolean = False
+        dicAttese(tmr) = strDialogo
         AddHandler tmr.Tick, Sub()
                                  For Each frm As Form In Application.OpenForms
                                      If frm.GetType.Name = strDialogo AndAlso frm.Visible Then
+                                         ' Answered at the next tick, once the dialog has finished showing.
+                                         If Not bVisto Then
+                                             bVisto = True
+                                             Exit For
+                                         End If
                                          tmr.Stop()
                                          tmr.Dispose()
+                                         dicAttese.Remove(tmr)
                                          Try
                                              azione(frm)
                                          Catch ex As Exception
@@ -84,12 +93,21 @@ Public Module Dialoghi
     End Sub
 
     Private exRisposta As Exception = Nothing
+    Private ReadOnly dicAttese As New Dictionary(Of Timer, String)
 
-    ''' <summary>Throws again the failure of the last answer to a dialog, if any.</summary>
+    ''' <summary>Throws again the failure of the last answer to a dialog, if any, and fails when a dialog
+    ''' that was to be answered did not open (its answer is dropped).</summary>
     Public Sub Verifica()
         Dim ex As Exception = exRisposta
         exRisposta = Nothing
+        Dim strMancanti As String = String.Join(", ", dicAttese.Values.ToArray)
+        For Each tmr As Timer In dicAttese.Keys.ToList
+            tmr.Stop()
+            tmr.Dispose()
+        Next
+        dicAttese.Clear()
         If ex IsNot Nothing Then Throw New Exception("Risposta al dialogo: " & ex.Message, ex)
+        If strMancanti <> "" Then Throw New Exception("Non si è aperto: " & strMancanti)
     End Sub
 
     ''' <summary>The console shows list strVista (tlbVisLead, tlbVisChiamate, …).</summary>
@@ -138,7 +156,8 @@ Public Module Dialoghi
     ''' <summary>Picks the rows of the codes in the pick list and confirms.</summary>
     Public Sub Scegli(ByVal z As FRMZOOM, ByVal ParamArray strCodici() As String)
         Dim dgrScelte As List(Of DataGridViewRow) = z.grRighe.Rows.Cast(Of DataGridViewRow).Where(Function(dgr) strCodici.Contains(NTSCStr(CType(dgr.DataBoundItem, DataRowView).Row(z.strColonna)))).ToList
-        If dgrScelte.Count > 0 Then z.grRighe.CurrentCell = dgrScelte(0).Cells(0)
+        If dgrScelte.Count <> strCodici.Length Then Throw New Exception("Lista di " & z.Text & ": non ha " & String.Join(",", strCodici))
+        z.grRighe.CurrentCell = dgrScelte(0).Cells(0)
         z.grRighe.ClearSelection()
         For Each dgr As DataGridViewRow In dgrScelte
             dgr.Selected = True

@@ -20,6 +20,23 @@ Public Class DialogLead
             Assert.Equal(0, b.Righe("SELECT * FROM ACTLOG").Rows.Count)
         End Using
     End Sub
+
+    ' The country's description goes beside the country (the editor's fields, on the form as Init creates it).
+    <Fact>
+    Public Sub Lead_StatoConDescrizione()
+        Using b As New Banco
+            Semina(b)
+            b.Avvia()
+            Dim f As FRMCSLEAD = CType(b.frmGser.NTSNewFormModal("FRMCSLEAD"), FRMCSLEAD)
+            f.Init(b.frmGser.oMenu, New CLE__CLDP, b.frmGser.DittaCorrente, Nothing)
+            f.InitEntity(b.frmGser.oCleGser)
+            f.edStato.Text = "ch"
+            f.edStato_Validated(f.edStato, EventArgs.Empty)
+            Assert.Equal("Svizzera", f.lbDesstato.Text)
+            Assert.Equal("", f.lbDescodling.Text)
+            f.Dispose()
+        End Using
+    End Sub
 #End Region
 
 #Region "FRMCSORGA"

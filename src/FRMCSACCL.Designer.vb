@@ -83,7 +83,7 @@ Partial Public Class FRMCSACCL
         'edAcclead
         '
         Me.edAcclead.EditValue = ""
-        Me.edAcclead.Location = New System.Drawing.Point(120, 40)
+        Me.edAcclead.Location = New System.Drawing.Point(130, 40)
         Me.edAcclead.Name = "edAcclead"
         Me.edAcclead.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
         Me.edAcclead.Size = New System.Drawing.Size(120, 20)
@@ -92,9 +92,9 @@ Partial Public Class FRMCSACCL
         'lbDesacclead
         '
         Me.lbDesacclead.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbDesacclead.Location = New System.Drawing.Point(245, 40)
+        Me.lbDesacclead.Location = New System.Drawing.Point(255, 40)
         Me.lbDesacclead.Name = "lbDesacclead"
-        Me.lbDesacclead.Size = New System.Drawing.Size(172, 20)
+        Me.lbDesacclead.Size = New System.Drawing.Size(162, 20)
         Me.lbDesacclead.TabIndex = 3
         Me.lbDesacclead.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

@@ -93,7 +93,7 @@ Partial Public Class FRMCSCHIC
         Me.opStatusC.NTSCheckValue = "S"
         Me.opStatusC.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opStatusC.Properties.Appearance.Options.UseBackColor = True
-        Me.opStatusC.Properties.Caption = "Chiuso non successo"
+        Me.opStatusC.Properties.Caption = "Chiuso con successo"
         Me.opStatusC.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
         Me.opStatusC.Size = New System.Drawing.Size(124, 19)
         Me.opStatusC.TabIndex = 90

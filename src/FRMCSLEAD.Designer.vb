@@ -716,6 +716,7 @@ Partial Public Class FRMCSLEAD
         'edCodlead
         '
         Me.edCodlead.EditValue = "0"
+        Me.edCodlead.Enabled = False
         Me.edCodlead.Location = New System.Drawing.Point(115, 8)
         Me.edCodlead.Name = "edCodlead"
         Me.edCodlead.NTSFormat = "0"

@@ -18,6 +18,7 @@ Public Class DialogChiamate
             Assert.Equal("Risolto", f.lbDescodmsos.Text)
             Assert.Equal(Date.Today, NTSCDate(f.edDatchiu.Text))
             Assert.True(f.opStatusC.Checked)
+            Assert.Equal("Chiuso con successo", f.opStatusC.Properties.Caption)
             Assert.True(b.frmGser.oCleGser.bChicAnnullato)
         End Using
     End Sub

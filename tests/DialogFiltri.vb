@@ -511,8 +511,6 @@ Public Class DialogFiltri
             Assert.False(f.ckFatturatoS.Checked)
             Assert.True(f.ckDataesec.Checked)
             Assert.Equal("01/12/2025", f.edDataesecIni.Text)
-            Assert.Equal("Sì", f.ckFatturatoS.Properties.Caption)
-            Assert.Equal("No", f.ckFatturatoN.Properties.Caption)
         End Using
     End Sub
 

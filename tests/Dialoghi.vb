@@ -66,8 +66,19 @@ Public Module Dialoghi
     Public Sub Rispondi(ByVal strDialogo As String, ByVal azione As Action(Of Object))
         Dim tmr As New Timer With {.Interval = 50}
         Dim bVisto As Boolean = False
+        Dim nTick As Integer = 0
         dicAttese(tmr) = strDialogo
         AddHandler tmr.Tick, Sub()
+                                 ' After 10 s the modal dialogs still open are closed, so a test fails instead of hanging.
+                                 nTick += 1
+                                 If nTick > 200 Then
+                                     tmr.Stop()
+                                     exRisposta = New Exception(strDialogo & " non risposto entro 10 s")
+                                     For Each frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                         frm.Close()
+                                     Next
+                                     Return
+                                 End If
                                  For Each frm As Form In Application.OpenForms
                                      If frm.GetType.Name = strDialogo AndAlso frm.Visible Then
                                          ' Answered at the next tick, once the dialog has finished showing.

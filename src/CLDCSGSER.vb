@@ -149,11 +149,6 @@ Public Class CLDCSGSER
         Return NTSCInt(ExecuteScalar("SELECT EXISTS (SELECT 1 " & strFromWhere & ")", oPar)) <> 0
     End Function
 
-    Private Shared Function DataONull(ByVal strData As String) As Object
-        If NTSCStr(strData).Trim = "" Then Return Nothing
-        Return NTSCDate(strData)
-    End Function
-
 #End Region
 
 #Region "Visibilità leads"
@@ -265,10 +260,6 @@ Public Class CLDCSGSER
         Return OpenRecordset(ColonneLeads() & SQL_FROM_LEADS & c.Where & " ORDER BY L.le_codlead", "DATI", c.Parametri)
     End Function
 
-    Public Function RitornaLead(ByVal lCodlead As Integer) As DataTable
-        Return OpenRecordset("SELECT * FROM LEADS WHERE le_codlead = ?", "LEADS", lCodlead)
-    End Function
-
     ' Where a lead is used, as the names the delete message shows.
     Public Function DoveUsatoLead(ByVal lCodlead As Integer) As List(Of String)
         Dim lDove As New List(Of String)
@@ -306,6 +297,10 @@ Public Class CLDCSGSER
     ' The internal operator (og_progr) of a login; 0 when there is none.
     Public Function RitornaOperatoreDaLogin(ByVal strOpnome As String) As Integer
         Return NTSCInt(ExecuteScalar("SELECT og_progr FROM ORGANIG WHERE og_tipork = 'I' AND og_coperat = ? ORDER BY og_progr LIMIT 1", strOpnome))
+    End Function
+
+    Public Function AggiornaOperatoreLead(ByVal lCodlead As Integer, ByVal lOpinc As Integer) As Integer
+        Return Execute("UPDATE LEADS SET le_opinc = ? WHERE le_codlead = ?", lOpinc, lCodlead)
     End Function
 
     Public Function InserisciLead(ByVal oValori As Object()) As Integer

@@ -127,7 +127,7 @@ Namespace SytaVan
         ''' <summary>Saves a setting into the settings file.</summary>
         Public Sub SaveSettingBus(ByVal strProg As String, ByVal strSezione As String, ByVal strSottoSez As String, ByVal strChiave As String, ByVal strValore As String, ByVal strPar6 As String, ByVal strPar7 As String, ByVal strPar8 As String, ByVal strPar9 As String)
             CaricaSettings()
-            dicSettings(ChiaveSetting(strProg, strSezione, strSottoSez, strChiave)) = strValore.Replace(vbCr, " ").Replace(vbLf, " ")
+            dicSettings(ChiaveSetting(strProg, strSezione, strSottoSez, strChiave)) = NTSCStr(strValore).Replace(vbCr, " ").Replace(vbLf, " ")
             If App.SettingsFile = "" Then Return
             File.WriteAllLines(App.SettingsFile, dicSettings.Select(Function(kv) kv.Key & "=" & kv.Value).ToArray)
         End Sub

@@ -53,8 +53,10 @@ Namespace SytaVan
             Return New Date(1900, 1, 1)
         End Function
 
-        ''' <summary>The text of a date in the program's short date format.</summary>
+        ''' <summary>The text of a date written dd/mm/yyyy, in the program's short date format.</summary>
         Public Function IntSetDate(ByVal strData As String) As String
+            Dim dtRis As Date
+            If Date.TryParseExact(strData, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, dtRis) Then Return dtRis.ToShortDateString
             Return NTSCDate(strData).ToShortDateString
         End Function
 

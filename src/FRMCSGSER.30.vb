@@ -96,6 +96,8 @@ Partial Public Class FRMCSGSER
 
 #Region "Griglie: doppio click e Invio aprono la riga"
 
+    ' Enter is used up by opening the row: the grid does not move on to the next one.
+
     Public Overridable Sub grLead_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grLead.MouseDoubleClick
         Try
             FileApri()
@@ -106,7 +108,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grLead_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grLead.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grLead_MouseDoubleClick(grLead, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grLead_MouseDoubleClick(grLead, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -122,7 +127,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grChia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grChia.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grChia_MouseDoubleClick(grChia, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grChia_MouseDoubleClick(grChia, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -138,7 +146,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grChi1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grChi1.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grChi1_MouseDoubleClick(grChi1, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grChi1_MouseDoubleClick(grChi1, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -154,7 +165,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grAttp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grAttp.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grAttp_MouseDoubleClick(grAttp, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grAttp_MouseDoubleClick(grAttp, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -170,7 +184,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grAttc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grAttc.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grAttc_MouseDoubleClick(grAttc, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grAttc_MouseDoubleClick(grAttc, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -186,7 +203,10 @@ Partial Public Class FRMCSGSER
 
     Public Overridable Sub grToff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grToff.KeyDown
         Try
-            If e.KeyCode = Keys.Enter Then grToff_MouseDoubleClick(grToff, Nothing)
+            If e.KeyCode = Keys.Enter Then
+                grToff_MouseDoubleClick(grToff, Nothing)
+                e.Handled = True
+            End If
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try

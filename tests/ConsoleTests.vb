@@ -370,8 +370,11 @@ Public Class ConsoleTests
     Public Sub J25_InvioSullaListaLeadApreLaRiga()
         Avvia()
         Clic("tlbVisLead")
-        Assert.Equal("", Banco.Uscita(Sub() frm.grLead_KeyDown(frm.grLead, New KeyEventArgs(Keys.Down))))
-        Assert.Equal("RunChild SytaVan FRMCRLEAD APRI;1", Banco.Uscita(Sub() frm.grLead_KeyDown(frm.grLead, New KeyEventArgs(Keys.Enter))).Trim)
+        Dim eGiu As New KeyEventArgs(Keys.Down), eInvio As New KeyEventArgs(Keys.Enter)
+        Assert.Equal("", Banco.Uscita(Sub() frm.grLead_KeyDown(frm.grLead, eGiu)))
+        Assert.False(eGiu.Handled)
+        Assert.Equal("RunChild SytaVan FRMCRLEAD APRI;1", Banco.Uscita(Sub() frm.grLead_KeyDown(frm.grLead, eInvio)).Trim)
+        Assert.True(eInvio.Handled)
     End Sub
 
     <Fact>

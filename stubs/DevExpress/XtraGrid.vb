@@ -125,7 +125,13 @@ Namespace DevExpress.XtraGrid
         ''' <summary>Binds the DataGridView again, so its columns find their fields in the rows now shown.</summary>
         Private Sub Collega()
             dgvDati.DataSource = Nothing
-            dgvDati.DataSource = bsDati
+            ' A hidden grid binds when it is shown again: its rows may be those of another list by then.
+            If Visible Then dgvDati.DataSource = bsDati
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            If Visible AndAlso dgvDati.DataSource IsNot bsDati Then Collega()
+            MyBase.OnVisibleChanged(e)
         End Sub
 
         ' The BindingSource shown now holds other rows (another table): bind them.

@@ -34,6 +34,9 @@ Namespace SytaVan
                 Case "ZOOMCOMUNI"
                     strColonna = "co_codcomu"
                     Return "SELECT co_codcomu, co_denom, co_cap, co_prov FROM COMUNI ORDER BY co_denom"
+                Case "ZOOMOPERAT"
+                    strColonna = "ope_opnome"
+                    Return "SELECT ope_opnome, ope_descr FROM OPERAT ORDER BY ope_opnome"
                 Case "ZOOMANAGRAC"
                     strColonna = "an_conto"
                     Return "SELECT an_conto, an_descr1 FROM ANAGRA WHERE an_tipo = 'C' ORDER BY an_descr1"
@@ -155,6 +158,13 @@ Namespace SytaVan
 
         Private Sub cmdOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOk.Click
             DialogResult = DialogResult.OK
+        End Sub
+
+        Private Sub grRighe_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles grRighe.KeyDown
+            If e.KeyCode = Keys.Enter Then
+                e.Handled = True
+                DialogResult = DialogResult.OK
+            End If
         End Sub
 
         Private Sub grRighe_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grRighe.CellDoubleClick

@@ -130,7 +130,7 @@ Namespace SytaVan
         ''' <summary>Validates the editor that has the focus, so its Validated handler runs before the
         ''' form reads its value (as when the user leaves it).</summary>
         Public Sub ValidaLastControl()
-            Dim ed As BaseEdit = EditorDi(NTSFindControlFocused(Me))
+            Dim ed As BaseEdit = EditorDi(If(NTSFindControlFocused(Me), ActiveControl))
             If ed IsNot Nothing Then ed.Valida(True)
         End Sub
 

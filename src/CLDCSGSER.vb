@@ -86,8 +86,10 @@ Public Class CLDCSGSER
     End Sub
 
     ' A date range given as text: an empty bound is not applied, and the full default range
-    ' (01/01/1900 - 31/12/2099) is no restriction at all. The end day is included.
-    Private Sub AggiungiIntervalloDate(ByVal c As CondizioniSQL, ByVal strColonna As String, ByVal strIni As String, ByVal strFin As String)
+    ' (01/01/1900 - 31/12/2099) is no restriction at all. The end day is included. bChiesto: the range
+    ' of a date box the user ticked, which keeps only the rows that have a date.
+    Private Sub AggiungiIntervalloDate(ByVal c As CondizioniSQL, ByVal strColonna As String, ByVal strIni As String, ByVal strFin As String, Optional ByVal bChiesto As Boolean = False)
+        If bChiesto Then c.Aggiungi(strColonna & " IS NOT NULL")
         Dim bIni As Boolean = NTSCStr(strIni).Trim <> ""
         Dim bFin As Boolean = NTSCStr(strFin).Trim <> ""
         Dim dtIni As Date = NTSCDate(strIni).Date
@@ -483,7 +485,7 @@ Public Class CLDCSGSER
             AggiungiCodice(c, "C.op_opresp", .lSnncFiltroOpresp)
             AggiungiCodice(c, "C.op_respcl", .lSnncFiltroRespcl)
             AggiungiIntervalloDate(c, "C.op_datchia", .strSnncFiltroDatchiaIni, .strSnncFiltroDatchiaFin)
-            If .bSnncFiltroDatchiu Then AggiungiIntervalloDate(c, "C.op_datchiu", .strSnncFiltroDatchiuIni, .strSnncFiltroDatchiuFin)
+            If .bSnncFiltroDatchiu Then AggiungiIntervalloDate(c, "C.op_datchiu", .strSnncFiltroDatchiuIni, .strSnncFiltroDatchiuFin, True)
             c.Aggiungi("C.op_codtchi BETWEEN ? AND ?", .nSnncFiltroCodtchiIni, .nSnncFiltroCodtchiFin)
             If .bSnncFiltroEsclTchi Then
                 Dim lEscl As New List(Of Object)
@@ -604,7 +606,7 @@ Public Class CLDCSGSER
                     c.Aggiungi("1 = 0")
                 End If
             End If
-            If .bSatpFiltroDataprev Then AggiungiIntervalloDate(c, "A.ap_dataprev", .strSatpFiltroDataprevIni, .strSatpFiltroDataprevFin)
+            If .bSatpFiltroDataprev Then AggiungiIntervalloDate(c, "A.ap_dataprev", .strSatpFiltroDataprevIni, .strSatpFiltroDataprevFin, True)
             ' Closed: S = done, C = not done.
             AggiungiCoppia(c, "A.ap_flevas", .bSatpFiltroFlevasC, .bSatpFiltroFlevasS)
             AggiungiTesto(c, "LE.le_citta", .strSatpFiltroCitta)
@@ -763,7 +765,7 @@ Public Class CLDCSGSER
             AggiungiCodice(c, "AC.ac_codtaco", .nSatcFiltroCodtaco)
             AggiungiCodice(c, "AC.ac_opinc", .lSatcFiltroOpinc)
             AggiungiTesto(c, "AC.ac_oggetto", .strSatcFiltroOggetto)
-            If .bSatcFiltroDataesec Then AggiungiIntervalloDate(c, "AC.ac_dataesec", .strSatcFiltroDataesecIni, .strSatcFiltroDataesecFin)
+            If .bSatcFiltroDataesec Then AggiungiIntervalloDate(c, "AC.ac_dataesec", .strSatcFiltroDataesecIni, .strSatcFiltroDataesecFin, True)
             ' Balance: S = closed, C = not closed.
             AggiungiCoppia(c, "AC.ac_salcon", .bSatcFiltroSalconC, .bSatcFiltroSalconS)
             AggiungiCoppia(c, "AC.ac_fatturato", .bSatcFiltroFatturatoN, .bSatcFiltroFatturatoS)

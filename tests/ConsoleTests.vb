@@ -789,6 +789,25 @@ Public Class ConsoleTests
         Assert.Contains(oBanco.Messaggi, Function(s) s.Contains("non è quello attualmente attivo"))
     End Sub
 
+    ' The user's gestures reach the console's handlers through the controls: a click on the toolbar entry
+    ' raises the item's ItemClick, a double-click on the grid raises the grid's MouseDoubleClick.
+    <Fact>
+    Public Sub Gesti_ClicSullaBarraEDoppioClicSullaGrigliaArrivanoAiGestori()
+        Avvia()
+        Dim tsVoce As ToolStripItem = Voci(frm).First(Function(v) v.Text = frm.tlbVisLead.Caption)
+        tsVoce.PerformClick()
+        Assert.True(frm.tlbVisLead.Down)
+        Dim dgvLead As DataGridView = frm.grLead.Controls.OfType(Of DataGridView).First
+        Assert.Equal(2, dgvLead.Rows.Count)
+        Dim miDoppio As Reflection.MethodInfo = GetType(DataGridView).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Assert.Equal("RunChild SytaVan FRMCRLEAD APRI;1", Banco.Uscita(Sub() miDoppio.Invoke(dgvLead, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})).Trim)
+    End Sub
+
+    Private Shared Function Voci(ByVal ctl As Control) As IEnumerable(Of ToolStripItem)
+        Dim lVoci As IEnumerable(Of ToolStripItem) = If(TypeOf ctl Is ToolStrip, CType(ctl, ToolStrip).Items.Cast(Of ToolStripItem), Enumerable.Empty(Of ToolStripItem))
+        Return lVoci.Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Voci(c)))
+    End Function
+
 #End Region
 
 End Class

@@ -77,6 +77,28 @@ Public Class ConsoleTests
         frm.tsGser.SelectedTabPage = frm.NtsTabPage3
     End Sub
 
+    ' The user clicks a row of a grid: the mouse is pressed and let go on its first cell.
+    Private Shared Sub ClicRiga(ByVal gr As Control, ByVal nRiga As Integer)
+        Dim dgv As DataGridView = gr.Controls.OfType(Of DataGridView).First
+        Dim rc As System.Drawing.Rectangle = dgv.GetCellDisplayRectangle(0, nRiga, False)
+        Dim lPunto As New IntPtr(((rc.Y + 3) << 16) Or (rc.X + 3))
+        Dim miWndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        miWndProc.Invoke(dgv, {Message.Create(dgv.Handle, &H201, New IntPtr(1), lPunto)})
+        miWndProc.Invoke(dgv, {Message.Create(dgv.Handle, &H202, IntPtr.Zero, lPunto)})
+        Application.DoEvents()
+    End Sub
+
+    ' The user rests the pointer on a toolbar item, its hint shows in a window of its own, which takes the
+    ' focus as under a window manager, and the user clicks the item: what the click writes on standard output.
+    Private Function ClicVoce(ByVal oVoce As DevExpress.XtraBars.BarItem) As String
+        Using frmSuggerimento As New Form With {.ShowInTaskbar = False, .Size = New System.Drawing.Size(120, 20)}
+            frmSuggerimento.Show()
+            Application.DoEvents()
+        End Using
+        Dim tsVoce As ToolStripItem = Voci(frm).First(Function(v) v.Text = oVoce.Caption)
+        Return Banco.Uscita(Sub() tsVoce.PerformClick()).Trim
+    End Function
+
     ' No error reached the user (GestError shows "FRMCSGSER: …").
     Private Sub NessunErrore()
         Assert.DoesNotContain(oBanco.Messaggi, Function(s) s.StartsWith("FRM"))
@@ -123,14 +145,11 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J04_Guida()
-        ' The item hands F1 to the host, whose help it is. Under Xvfb no window is active (no window
-        ' manager), so the key reaches none: the console must just stay as it is.
+    Public Sub J04_GuidaChiedeLAiutoDellaConsole()
+        ' The item presses F1, the help of the host, which is not part of this program.
         Avvia()
-        Clic("tlbGuida")
-        Application.DoEvents()
-        Assert.True(frm.Visible)
-        NessunErrore()
+        Assert.Equal("Help FRMCSGSER", ClicVoce(frm.tlbGuida))
+        Assert.Equal({"La guida di FRMCSGSER non è installata."}, oBanco.Messaggi.ToArray)
     End Sub
 
     <Fact>
@@ -206,14 +225,24 @@ Public Class ConsoleTests
 
     <Fact>
     Public Sub J12_FiltriApreIlFiltroDellaListaERicarica()
+        ' The list narrows under its current row (the second) and keeps working after.
         Avvia()
-        Clic("tlbVisLead")
-        Rispondi(Of FRMCSSLEA)(Sub(d)
-                                          d.ckStatusA.Checked = False
-                                          d.cmdOk.PerformClick()
-                                      End Sub)
-        Clic("tlbFiltri")
-        Assert.Equal({2}, Dati.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("le_codlead"))).ToArray)
+        Clic("tlbVisChiamate")
+        ClicRiga(frm.grChia, 1)
+        Dim dgvChia As DataGridView = frm.grChia.Controls.OfType(Of DataGridView).First
+        For Each strLead As String In {"1", "0"}
+            Rispondi(Of FRMCSSNNC)(Sub(d)
+                                              d.edCodlead.Text = strLead
+                                              d.cmdOk.PerformClick()
+                                          End Sub)
+            Clic("tlbFiltri")
+            If strLead = "1" Then
+                Assert.Equal({7}, Dati.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("op_codchia"))).ToArray)
+                Assert.Equal(7, CInt(frm.grvChia.NTSGetCurrentDataRow()("op_codchia")))
+                Assert.Equal(System.Drawing.Color.Red.ToArgb.ToString, Dati.Rows(0)("backcolor_op_prior").ToString)
+            End If
+        Next
+        Assert.Equal(2, dgvChia.Rows.Count)
         NessunErrore()
     End Sub
 
@@ -315,7 +344,7 @@ Public Class ConsoleTests
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
         Assert.Equal("1", frm.edCodlead.Text)
-        Assert.Equal("ID CHIAMATA --> '7'", frm.lbChiamata.Text.Replace("|", ""))
+        Assert.Equal("ID CHIAMATA --> '7'", frm.lbChiamata.Text)
         Assert.Contains("Oggetto: Stampante guasta", frm.edChiamata.Text)
         Assert.Contains("Status: Aperto/da trattare", frm.edChiamata.Text)
         Assert.True(frm.tlbApriChiamata.Enabled)
@@ -475,7 +504,12 @@ Public Class ConsoleTests
         Clic("tlbChiamataAssegna")
         Assert.Equal(20, CInt(Valore("SELECT op_opinc FROM NNCHIAM WHERE op_codchia = 7")))
         Assert.Equal(20, CInt(Dati.Rows(0)("op_opinc")))
-        NessunErrore()
+        ' On another row the user leaves the calendar with Annulla: nothing is assigned, nothing said.
+        ClicRiga(frm.grChia, 1)
+        Rispondi(Of FRMZOOM)(Sub(z) z.cmdAnnulla.PerformClick())
+        Clic("tlbChiamataAssegna")
+        Assert.Equal(0, CInt(Valore("SELECT op_opinc FROM NNCHIAM WHERE op_codchia = 8")))
+        Assert.Empty(oBanco.Messaggi)
     End Sub
 
     <Fact>
@@ -521,7 +555,11 @@ Public Class ConsoleTests
         Rispondi(Of FRMZOOM)(Sub(z) z.cmdOk.PerformClick())
         Clic("tlbAttprevcAssegna")
         Assert.Equal(20, CInt(Valore("SELECT ap_opinc FROM ATTPREVC WHERE ap_codattp = 30")))
-        NessunErrore()
+        ' Assegna again, left with Annulla: nothing more is assigned, nothing said.
+        Rispondi(Of FRMZOOM)(Sub(z) z.cmdAnnulla.PerformClick())
+        Clic("tlbAttprevcAssegna")
+        Assert.Equal(0, CInt(Valore("SELECT ap_opinc1 FROM ATTPREVC WHERE ap_codattp = 30")))
+        Assert.Empty(oBanco.Messaggi)
     End Sub
 
     <Fact>
@@ -576,16 +614,16 @@ Public Class ConsoleTests
     Public Sub J47_LocalizzaTuttiILeadDellaLista()
         Avvia()
         Clic("tlbVisLead")
-        frm.grLead.Focus()
-        Assert.Equal("RunChild SytaVan FRM__LOCA ctlPar1=ANAGRAFICHE(2)", Lancio("tlbLocalizzaEx"))
+        ClicRiga(frm.grLead, 1)
+        Assert.Equal("RunChild SytaVan FRM__LOCA ctlPar1=ANAGRAFICHE(2)", ClicVoce(frm.tlbLocalizzaEx))
     End Sub
 
     <Fact>
     Public Sub J48_SkypeAlLeadDellaRiga()
         Avvia()
         Clic("tlbVisChiamate")
-        frm.grChia.Focus()
-        Assert.Equal("RunChild SytaVan FRM__SKYP strPar1=L dPar1=1", Lancio("tlbSkype"))
+        ClicRiga(frm.grChia, 1)
+        Assert.Equal("RunChild SytaVan FRM__SKYP strPar1=L dPar1=2", ClicVoce(frm.tlbSkype))
     End Sub
 
     <Fact>
@@ -688,9 +726,10 @@ Public Class ConsoleTests
     <Fact>
     Public Sub J60_CaricoDeiTecniciNelGiorno()
         Avvia()
-        oBanco.Sql("UPDATE ATTPREVC SET ap_opinc = 20")
-        frm.edTecDtAttiv_ValidatedAndChanged(frm.edTecDtAttiv, EventArgs.Empty)
-        Assert.Equal("admin: n.1, t.2,30", CType(frm.liTecnici.DataSource, DataTable).Rows(0)("val"))
+        Mappa()
+        oBanco.Sql("UPDATE ATTPREVC SET ap_opinc = 20, ap_dataprev = ?", Date.Today.AddDays(1))
+        Scrivi(frm.edTecDtAttiv, Date.Today.AddDays(1).ToShortDateString)
+        Assert.Equal("admin: n.1, t.2,30", frm.liTecnici.Controls.OfType(Of ListBox).First.Items(0))
     End Sub
 
     <Fact>

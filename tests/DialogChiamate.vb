@@ -179,7 +179,8 @@ Public Class DialogChiamate
             b.Avvia()
             Dim f As FRMCSPIAN = ApriPian(b, 1)
             Scrivi(f.edOpinc1, "2")
-            f.cmdAnnulla_Click(Nothing, Nothing)
+            f.cmdAnnulla.PerformClick()
+            Assert.False(f.Visible)
             Assert.False(f.bOk)
             Assert.Equal(0, NTSCInt(b.Righe("SELECT ap_opinc1 FROM ATTPREVC WHERE ap_codattp = 1").Rows(0)(0)))
         End Using

@@ -363,11 +363,11 @@ Public Class EntitaRegole
                 b.Sql("INSERT INTO LEADS (le_codlead, le_descr1) VALUES (?, 'Usato')", lCodlead)
                 b.Sql(strUso.Split("|"c)(1))
                 Dim f As FRMCSLEAD = EditorLead(b, lCodlead)
-                Assert.Equal("Attenzione!" & vbCrLf & "Il Lead che si vuole eliminare è utilizzato nelle |" & strUso.Split("|"c)(0) & "|." & vbCrLf & "Cancellazione non possibile.",
+                Assert.Equal("Attenzione!" & vbCrLf & "Il Lead che si vuole eliminare è utilizzato nelle " & strUso.Split("|"c)(0) & "." & vbCrLf & "Cancellazione non possibile.",
                              Avvisi(b, Sub() f.tlbCancella_ItemClick(Nothing, Nothing)))
                 f.Dispose()
             Next
-            Assert.Contains("|Chiamate, Attività da svolgere, Attività eseguite, Offerte|", Avvisi(b, Sub() EditorLead(b, 1).tlbCancella_ItemClick(Nothing, Nothing)))
+            Assert.Contains("nelle Chiamate, Attività da svolgere, Attività eseguite, Offerte.", Avvisi(b, Sub() EditorLead(b, 1).tlbCancella_ItemClick(Nothing, Nothing)))
             Assert.Equal(7, b.Righe("SELECT * FROM LEADS").Rows.Count)
             ' Lead 3 is used nowhere: it goes, with its contacts.
             b.Sql("INSERT INTO ORGANIG (og_progr, og_tipork, og_codlead) VALUES (11, 'L', 3)")

@@ -234,6 +234,14 @@ Namespace DevExpress.XtraBars
 
         Private Sub VoceClick(ByVal sender As Object, ByVal e As EventArgs)
             If Not bEnabled Then Return
+            ' Neither an item nor its hint takes the focus: the control the user was in has it again
+            ' before the click is handled, whatever window (a hint, a menu) took it meanwhile.
+            Dim v As ToolStripItem = CType(sender, ToolStripItem)
+            Do While v.OwnerItem IsNot Nothing
+                v = v.OwnerItem
+            Loop
+            Dim frm As Form = If(v.Owner Is Nothing, Nothing, v.Owner.FindForm)
+            If frm IsNot Nothing AndAlso frm.ActiveControl IsNot Nothing AndAlso Not frm.ActiveControl.Focused Then frm.ActiveControl.Focus()
             Clic(TryCast(CType(sender, ToolStripItem).Tag, BarItemLink))
         End Sub
 

@@ -754,6 +754,7 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly lbLista As New ListBox
         Private ReadOnly oSelectedIndices As ListBoxControlSelectedIndices
         Private oDataSource As Object
+        Private blDati As IBindingList
         Private strDisplayMember As String = ""
         Private strValueMember As String = ""
         Private ReadOnly lstValori As New List(Of Object)
@@ -811,9 +812,9 @@ Namespace DevExpress.XtraEditors
             Return oVoce
         End Function
 
-        ''' <summary>Fills the list again from the data source, keeping the selected value if it is still there.</summary>
+        ''' <summary>Fills the list again from the data source, keeping the selected values that are still there.</summary>
         Private Sub Ricostruisci()
-            Dim oValorePrima As Object = SelectedValue
+            Dim lstSelezionati As List(Of Object) = lbLista.SelectedIndices.Cast(Of Integer).Where(Function(i) i < lstValori.Count).Select(Function(i) lstValori(i)).ToList
             bRicostruzione = True
             Try
                 lbLista.BeginUpdate()
@@ -835,7 +836,9 @@ Namespace DevExpress.XtraEditors
                     Next
                 End If
                 lbLista.EndUpdate()
-                If oValorePrima IsNot Nothing Then SelectedValue = oValorePrima
+                For i As Integer = 0 To lstValori.Count - 1
+                    If lstSelezionati.Exists(Function(o) Valori.StessoValore(o, lstValori(i))) Then lbLista.SetSelected(i, True)
+                Next
             Finally
                 bRicostruzione = False
             End Try
@@ -846,10 +849,18 @@ Namespace DevExpress.XtraEditors
                 Return oDataSource
             End Get
             Set(ByVal value As Object)
+                If blDati IsNot Nothing Then RemoveHandler blDati.ListChanged, AddressOf DatiCambiati
                 oDataSource = value
+                blDati = TryCast(If(TypeOf value Is IListSource, CType(value, IListSource).GetList, value), IBindingList)
+                If blDati IsNot Nothing Then AddHandler blDati.ListChanged, AddressOf DatiCambiati
                 Ricostruisci()
             End Set
         End Property
+
+        ' Rows added, changed or taken away in the data source show at once.
+        Private Sub DatiCambiati(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            Ricostruisci()
+        End Sub
 
         Public Property DisplayMember As String
             Get

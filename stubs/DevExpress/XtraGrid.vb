@@ -107,7 +107,10 @@ Namespace DevExpress.XtraGrid
                 Return oDataSource
             End Get
             Set(ByVal value As Object)
-                If bsDati IsNot Nothing Then RemoveHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
+                If bsDati IsNot Nothing Then
+                    RemoveHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
+                    RemoveHandler bsDati.CurrencyManager.ListChanged, AddressOf ListaCambiata
+                End If
                 oDataSource = value
                 If value Is Nothing Then
                     bsDati = Nothing
@@ -117,7 +120,11 @@ Namespace DevExpress.XtraGrid
                     bsInterno.DataSource = value
                     bsDati = bsInterno
                 End If
-                If bsDati IsNot Nothing Then AddHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
+                If bsDati IsNot Nothing Then
+                    AddHandler bsDati.DataSourceChanged, AddressOf DatiCambiati
+                    ' Before the DataGridView's own handler, which it adds when it is bound (Collega).
+                    AddHandler bsDati.CurrencyManager.ListChanged, AddressOf ListaCambiata
+                End If
                 Collega()
             End Set
         End Property
@@ -137,6 +144,12 @@ Namespace DevExpress.XtraGrid
         ' The BindingSource shown now holds other rows (another table): bind them.
         Private Sub DatiCambiati(ByVal sender As Object, ByVal e As EventArgs)
             Collega()
+        End Sub
+
+        ' Mono's DataGridView reads the focused position of a list that now holds fewer rows before that
+        ' position is brought within them: bring it within them first.
+        Private Sub ListaCambiata(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If bsDati IsNot Nothing AndAlso bsDati.Position >= bsDati.Count Then bsDati.ResetBindings(False)
         End Sub
 
         Public Property MainView As BaseView

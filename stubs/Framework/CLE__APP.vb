@@ -1,7 +1,8 @@
 ' Stand-in for the ERP suite's application object CLE__APP (not its code): company, operator, folders and
 ' formats from the program's settings, the message boxes and the texts. Tr hands back the given Italian
-' text. For tests only, RegistraMessaggi makes the message boxes record their text and give a preset answer
-' instead of waiting for a person; nothing but a test's own call sets it.
+' text, without the marks of its variable parts. For tests only, RegistraMessaggi makes the message boxes
+' record their text and give a preset answer instead of waiting for a person; nothing but a test's own call
+' sets it.
 Namespace SytaVan
 
     Public Class CLE__APP_User
@@ -43,8 +44,9 @@ Namespace SytaVan
             Return MessageBox.Show(strMsg, "SytaVan", btn, icon, defBtn)
         End Function
 
+        ''' <summary>The text to show: the given one, without the | that mark its variable parts.</summary>
         Public Function Tr(ByVal oForm As Object, ByVal lId As Long, ByVal strTesto As String) As String
-            Return strTesto
+            Return strTesto.Replace("|", "")
         End Function
 
         Public Sub MsgBoxErr(ByVal strMsg As String)

@@ -5,8 +5,21 @@ Namespace SytaVan
 
     Public Module NTSZOOM
 
-        ' The code the zoom starts from, and the code chosen when it closes (unchanged when cancelled).
-        Public strIn As String = ""
+        ' The code the zoom starts from, as its caller sets it before opening it; the code chosen when it
+        ' closes. A cancelled zoom leaves the code its caller set, or none: a code left by an earlier zoom is
+        ' no choice of this one.
+        Private strCodice As String = ""
+        Private bCodiceDato As Boolean
+
+        Public Property strIn As String
+            Get
+                Return strCodice
+            End Get
+            Set(ByVal value As String)
+                strCodice = value
+                bCodiceDato = True
+            End Set
+        End Property
 
         ''' <summary>A named zoom: its query, the column handed back in strIn and whether more rows may be chosen.</summary>
         Private Function QueryZoom(ByVal strZoom As String, ByVal oPar As CLE__PATB, ByRef strColonna As String, ByRef lPar As List(Of Object)) As String
@@ -44,8 +57,10 @@ Namespace SytaVan
             Return ""
         End Function
 
-        ''' <summary>Opens the named zoom. strIn holds the chosen code afterwards (unchanged when cancelled).</summary>
+        ''' <summary>Opens the named zoom. strIn holds the chosen code afterwards (see strIn when cancelled).</summary>
         Public Sub ZoomStrIn(ByVal strZoom As String, ByVal strDitta As String, ByRef oPar As CLE__PATB)
+            If Not bCodiceDato Then strCodice = ""
+            bCodiceDato = False
             If oPar Is Nothing Then oPar = New CLE__PATB
             Dim strColonna As String = ""
             Dim lPar As List(Of Object) = Nothing
@@ -67,7 +82,7 @@ Namespace SytaVan
                     oPar.strTipo = NTSCDate(drScelte(0)("ca_data")).ToShortDateString
                     oPar.strAlfpar = NTSCDec(drScelte(0)("ca_oredisp")).ToString
             End Select
-            If drScelte.Count > 0 AndAlso Not bMulti Then strIn = NTSCStr(drScelte(0)(strColonna))
+            If drScelte.Count > 0 AndAlso Not bMulti Then strCodice = NTSCStr(drScelte(0)(strColonna))
         End Sub
 
         ''' <summary>The standard zoom of a lookup table by its number: the chosen code, or strValore when cancelled.</summary>

@@ -44,6 +44,16 @@ Namespace SytaVan
             End Get
         End Property
 
+        ' F1 asks the suite for the help of the form, which is not part of this program: it is reported as
+        ' the suite's other programs are.
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyData <> Keys.F1 OrElse e.Handled Then Return
+            e.Handled = True
+            Console.WriteLine("Help " & Me.GetType.Name)
+            CLE__APP.Mostra("La guida di " & Me.GetType.Name & " non è installata.", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        End Sub
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             bInFormLoad = True
             Try

@@ -207,8 +207,8 @@ Partial Public Class FRMCSGSER
             ' N, S and W.
             le_usaem.NTSSetParamCMB(oMenu, oApp.Tr(Me, 129810220159047721, "Modalità di corrispondenza"), dtModalitaAcquisizione, "val", "cod")
             le_contatt.NTSSetParamSTR(oMenu, oApp.Tr(Me, 129810220741794707, "Contatto"), 0, True)
-            le_zona.NTSSetParamSTR(oMenu, oApp.Tr(Me, 129810220896976447, "Zona"), 0, True)
-            le_deszona.NTSSetParamNUMTabe(oMenu, oApp.Tr(Me, 129810221012303141, "Descrizione zona"), 306)
+            le_zona.NTSSetParamNUMTabe(oMenu, oApp.Tr(Me, 129810220896976447, "Zona"), 306)
+            le_deszona.NTSSetParamSTR(oMenu, oApp.Tr(Me, 129810221012303141, "Descrizione zona"), 0, True)
             le_categ.NTSSetParamNUMTabe(oMenu, oApp.Tr(Me, 129810221179057591, "Categoria"), 81)
             le_descateg.NTSSetParamSTR(oMenu, oApp.Tr(Me, 129810221301991999, "Descrizione categoria"), 0, True)
             le_agente.NTSSetParamNUMTabe(oMenu, oApp.Tr(Me, 129810221489489433, "Agente"), 69)

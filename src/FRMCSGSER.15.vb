@@ -95,41 +95,49 @@ Partial Public Class FRMCSGSER
                             ' Walking the links from the end lets RemoveAt drop one without
                             ' shifting the links still waiting to be checked.
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'attività
                         If tlbMain.ItemLinks(i).Item.Name = tlbNuovaAttprevc.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'attività
                         If tlbMain.ItemLinks(i).Item.Name = tlbNuovaAttconsc.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'chiamata
                         If tlbMain.ItemLinks(i).Item.Name = tlbNuovaChiamata.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'offerta
                         If tlbMain.ItemLinks(i).Item.Name = tlbNuovaOfferta.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'skype
                         If tlbMain.ItemLinks(i).Item.Name = tlbSkype.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'localizza
                         If tlbMain.ItemLinks(i).Item.Name = tlbLocalizza.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'localizza esteso
                         If tlbMain.ItemLinks(i).Item.Name = tlbLocalizzaEx.Name Then
                             tlbMain.ItemLinks.RemoveAt(i)
+                            Continue For
                         End If
 
                         'dati cliente

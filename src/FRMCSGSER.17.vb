@@ -94,8 +94,8 @@ Partial Public Class FRMCSGSER
         End If
       End If
 
-      ' The lead passed is v, the row lead, and stays 0 when edCodlead is empty.
-      NuovaOfferta(v, vCodchia, 0)
+      ' The lead passed is the active one in edCodlead.
+      NuovaOfferta(NTSCInt(edCodlead.Text), vCodchia, 0)
     Catch ex As Exception
       Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try

@@ -55,19 +55,17 @@ Partial Public Class FRMCSGSER
             ' The lead box is cleared and the open-offers button is disabled before the zero
             ' check, so a row without a lead never shows the previous lead.
             cmdOfferteAperte.Enabled = False
-            ' A row with a lead code of 0 leaves here, before the call part runs, so lbChiamata,
-            ' edCodchia and edChiamata keep what the previous row put there.
-            If NTSCInt(edCodlead.Text) = 0 Then
-                Exit Sub
-            End If
-
-            Call CompilaBoxLeadOrganig(NTSCInt(edCodlead.Text))
-            Call CheckOfferteAperte(True)
-            Call GctlSetVisEnab(tlbApriLead, False)
-            If nLOrg <> 0 Then
-                Call GctlSetVisEnab(tlbDatiCliente, False)
-            Else
-                tlbDatiCliente.Enabled = False
+            ' A row with a lead code of 0 skips the lead part, and the call part below still runs
+            ' for it.
+            If NTSCInt(edCodlead.Text) <> 0 Then
+                Call CompilaBoxLeadOrganig(NTSCInt(edCodlead.Text))
+                Call CheckOfferteAperte(True)
+                Call GctlSetVisEnab(tlbApriLead, False)
+                If nLOrg <> 0 Then
+                    Call GctlSetVisEnab(tlbDatiCliente, False)
+                Else
+                    tlbDatiCliente.Enabled = False
+                End If
             End If
 
             Call cmdAzzeraFiltroChiamata_Click(Me, Nothing)
@@ -161,19 +159,17 @@ Partial Public Class FRMCSGSER
             edCodlead.Text = NTSCStr(grvAttp.NTSGetCurrentDataRow("ap_codlead"))
             edLead.Text = ""
             cmdOfferteAperte.Enabled = False
-            ' A row with a lead code of 0 leaves here, before the call part runs, so lbChiamata,
-            ' edCodchia and edChiamata keep what the previous row put there.
-            If NTSCInt(edCodlead.Text) = 0 Then
-                Exit Sub
-            End If
-
-            Call CompilaBoxLeadOrganig(NTSCInt(edCodlead.Text))
-            Call CheckOfferteAperte(True)
-            Call GctlSetVisEnab(tlbApriLead, False)
-            If nLOrg <> 0 Then
-                Call GctlSetVisEnab(tlbDatiCliente, False)
-            Else
-                tlbDatiCliente.Enabled = False
+            ' A row with a lead code of 0 skips the lead part, and the call part below still runs
+            ' for it.
+            If NTSCInt(edCodlead.Text) <> 0 Then
+                Call CompilaBoxLeadOrganig(NTSCInt(edCodlead.Text))
+                Call CheckOfferteAperte(True)
+                Call GctlSetVisEnab(tlbApriLead, False)
+                If nLOrg <> 0 Then
+                    Call GctlSetVisEnab(tlbDatiCliente, False)
+                Else
+                    tlbDatiCliente.Enabled = False
+                End If
             End If
 
             Call cmdAzzeraFiltroChiamata_Click(Me, Nothing)

@@ -155,7 +155,7 @@ Partial Public Class FRMCSGSER
       ' line.
       sIndiriz = ""
 
-      If oCleGser.RitornaOrganigDaLead(NTSCInt(edCodlead.Text), dtTemp) Then
+      If oCleGser.RitornaOrganigDaLead(lCodlead, dtTemp) Then
 
         For Ciclo As Integer = 0 To dtTemp.Rows.Count - 1
           If sIndiriz <> "" Then

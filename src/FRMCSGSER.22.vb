@@ -184,6 +184,7 @@ Partial Public Class FRMCSGSER
                 bChiamataInserita = True
             End If
 
+            If Not bNew And (Not edCodchia.Text = "") Then iNumchiaNew = NTSCInt(edCodchia.Text)
             If Not bNew And (Not iNumchiaNew = 0) And (Not edCodlead.Text = "") And (Not edCodchia.Text = "") Then
                 'Modifica già inserita
                 bChiamataInserita = True

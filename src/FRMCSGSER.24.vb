@@ -249,7 +249,7 @@ Partial Public Class FRMCSGSER
             oCleGser.strSoffFiltroDatordFin = Trim(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroDatordfin", IntSetDate("31/12/2099"), " ", IntSetDate("31/12/2099")))
             oCleGser.bSoffFiltroFlevasN = CBool(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroFlevasN", "-1", " ", "-1"))
             oCleGser.bSoffFiltroFlevasS = CBool(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroFlevasS", "-1", " ", "-1"))
-            oCleGser.nSoffFiltroCodagen = CInt(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroCodagen", "0", " ", "0"))
+            oCleGser.nSoffFiltroCodagen = NTSCInt(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroCodagen", "0", " ", "0"))
             oCleGser.nSoffFiltroCodagen2 = NTSCInt(oMenu.GetSettingBus("BSCSSOFF", "RECENT", ".", "FiltroCodagen2", "0", " ", "0"))
             ' The expiry-date range uses the same 1900 to 2099 defaults as the order-date range
             ' above.

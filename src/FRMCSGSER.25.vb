@@ -233,9 +233,9 @@ Partial Public Class FRMCSGSER
     Try
       ' Seven fields, each followed by ";". Codes are zero-padded to 9 digits by keeping the
       ' last 9 characters, so 42 becomes "000000042". The lead field is built from
-      ' edCodlead.Text, and the second, fourth and fifth fields are always all zeros.
+      ' lCodlead, and the second, fourth and fifth fields are always all zeros.
       strParam = "NUOV;" & "".PadLeft(9, "0"c) & ";" & _
-                 Microsoft.VisualBasic.Right("".PadLeft(9, "0"c) & edCodlead.Text, 9) & ";" & _
+                 Microsoft.VisualBasic.Right("".PadLeft(9, "0"c) & lCodlead.ToString, 9) & ";" & _
                  "".PadLeft(9, "0"c) & ";" & _
                  "".PadLeft(9, "0"c) & ";" & _
                  Microsoft.VisualBasic.Right("".PadLeft(9, "0"c) & lCodchia.ToString, 9) & ";" & _

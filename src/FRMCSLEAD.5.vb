@@ -193,7 +193,7 @@ Partial Public Class FRMCSLEAD
             End If
             If oMenu.ValCodiceDb(Me.edAbi.Text, DittaCorrente, "ABI", "N", strDescrizione, Nothing, "", "", "") = False Then
                 Call oApp.MsgBoxInfo(oApp.Tr(Me, 129817249427070313, "Attenzione!" & vbCrLf & "Codice ABI Banca inesistente."))
-                Me.edAbi.OldEditValue.ToString()
+                Me.edAbi.Text = Me.edAbi.OldEditValue.ToString()
 
                 ' The tab holding the field is selected before Focus so that the field being
                 ' corrected is visible.
@@ -307,7 +307,7 @@ Partial Public Class FRMCSLEAD
             If Me.oCleGser.DecodificaABICAB(NTSCInt(Me.edAbi.Text), NTSCInt(Me.edCab.Text), strRagSoc) = False Then
                 Call oApp.MsgBoxInfo(oApp.Tr(Me, 129817260892714844, "Attenzione!" & vbCrLf & "Codice CAB Filiale inesistente."))
                 Me.edCab.Text = Me.edCab.OldEditValue.ToString
-                Me.tsLead.SelectedTabPageIndex = 0
+                Me.tsLead.SelectedTabPageIndex = 1
                 Me.edAbi.Focus()
             Else
                 Me.edBanc2.Text = strRagSoc

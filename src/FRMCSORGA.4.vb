@@ -88,8 +88,8 @@ Partial Public Class FRMCSORGA
         Exit Function
       End If
 
-      ' If the row for edProgr is not found, the check falls through and reports no change. On
-      ' an exception the function also returns False.
+      ' If the row for edProgr is not found, the record counts as changed. On an exception the
+      ' function returns False.
       If oMenu.ValCodiceDb(edProgr.Text, DittaCorrente, "ORGANIG", "N", "", oDTDati, "", "", "") Then
         With oDTDati.Rows(0)
           If edSede.Text <> NTSCStr(.Item("og_sede")) Then
@@ -108,13 +108,10 @@ Partial Public Class FRMCSORGA
             DatiCambiati = True
             Exit Function
           End If
-          ' The contact code is compared only while its editor has focus, so a code changed and
-          ' left earlier does not by itself mark the record as changed.
-          If edCodcont.EditorContainsFocus Then
-            If NTSCInt(edCodcont.Text) <> NTSCInt(.Item("og_codcont")) Then
-              DatiCambiati = True
-              Exit Function
-            End If
+          ' The contact code is compared as a number, whether or not its editor has focus.
+          If NTSCInt(edCodcont.Text) <> NTSCInt(.Item("og_codcont")) Then
+            DatiCambiati = True
+            Exit Function
           End If
           If edTitolo.Text <> NTSCStr(.Item("og_titolo")) Then
             DatiCambiati = True
@@ -189,6 +186,9 @@ Partial Public Class FRMCSORGA
             Exit Function
           End If
         End With
+      Else
+        DatiCambiati = True
+        Exit Function
       End If
       DatiCambiati = False
 

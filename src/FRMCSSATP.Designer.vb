@@ -327,7 +327,7 @@ Partial Class FRMCSSATP
         '
         'ckSchedulateS
         '
-        Me.ckSchedulateS.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.ckSchedulateS.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckSchedulateS.EditValue = True
         Me.ckSchedulateS.Location = New System.Drawing.Point(16, 43)
         Me.ckSchedulateS.Name = "ckSchedulateS"

@@ -598,7 +598,7 @@ Partial Class FRMCSSOFF
         '
         'ckChiusoN
         '
-        Me.ckChiusoN.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.ckChiusoN.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckChiusoN.EditValue = True
         Me.ckChiusoN.Location = New System.Drawing.Point(17, 23)
         Me.ckChiusoN.Name = "ckChiusoN"

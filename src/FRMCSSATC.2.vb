@@ -267,7 +267,6 @@ Partial Public Class FRMCSSATC
         '
         'edCodattp
         '
-        Me.edCodattp.Cursor = System.Windows.Forms.Cursors.SizeNWSE
         Me.edCodattp.EditValue = "0"
         Me.edCodattp.Location = New System.Drawing.Point(172, 12)
         Me.edCodattp.Name = "edCodattp"
@@ -672,7 +671,6 @@ Partial Public Class FRMCSSATC
         '
         'edCodlead
         '
-        Me.edCodlead.Cursor = System.Windows.Forms.Cursors.SizeNWSE
         Me.edCodlead.EditValue = "0"
         Me.edCodlead.Location = New System.Drawing.Point(172, 34)
         Me.edCodlead.Name = "edCodlead"

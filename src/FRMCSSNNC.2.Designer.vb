@@ -311,7 +311,7 @@ Partial Class FRMCSSNNC
         '
         'ckEsclTchi
         '
-        Me.ckEsclTchi.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.ckEsclTchi.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckEsclTchi.Location = New System.Drawing.Point(18, 440)
         Me.ckEsclTchi.Name = "ckEsclTchi"
         Me.ckEsclTchi.NTSCheckValue = "S"
@@ -325,7 +325,6 @@ Partial Class FRMCSSNNC
         '
         'edCodtchiFin
         '
-        Me.edCodtchiFin.Cursor = System.Windows.Forms.Cursors.SizeNWSE
         Me.edCodtchiFin.EditValue = "9999"
         Me.edCodtchiFin.Location = New System.Drawing.Point(485, 413)
         Me.edCodtchiFin.Name = "edCodtchiFin"
@@ -383,7 +382,6 @@ Partial Class FRMCSSNNC
         '
         'edCommecaIni
         '
-        Me.edCommecaIni.Cursor = System.Windows.Forms.Cursors.SizeNWSE
         Me.edCommecaIni.EditValue = "0"
         Me.edCommecaIni.Location = New System.Drawing.Point(151, 22)
         Me.edCommecaIni.Name = "edCommecaIni"

@@ -392,7 +392,10 @@ Public Class ConsoleTests
         Avvia()
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
+        ' What the call's editor saves shows in the call's summary when it closes.
+        oBanco.Sql("UPDATE NNCHIAM SET op_oggetto = 'Toner esaurito' WHERE op_codchia = 7")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI APRI;000000000;000000007;000000000;000000000;", Lancio("tlbApriChiamata"))
+        Assert.Contains("Oggetto: Toner esaurito", frm.edChiamata.Text)
     End Sub
 
     <Fact>
@@ -826,6 +829,32 @@ Public Class ConsoleTests
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BSCRGSOF CLSCRGSOF NUOV;000000000;000000002;000000000;000000000;000000008;000000000;", Lancio("tlbOffertaNuovaOfferta"))
         Assert.Contains(oBanco.Messaggi, Function(s) s.Contains("non è quello attualmente attivo"))
+        ' The same from the list of calls, on call 7 of lead 1.
+        Clic("tlbVisChiamate")
+        Assert.Equal(7, NTSCInt(frm.grvChia.NTSGetCurrentDataRow("op_codchia")))
+        Assert.Equal("RunChild BSCRGSOF CLSCRGSOF NUOV;000000000;000000002;000000000;000000000;000000008;000000000;", Lancio("tlbChiamataNuovaOfferta"))
+    End Sub
+
+    ' An activity without a lead shows its own call, not the call of the row set before it.
+    <Fact>
+    Public Sub RigaDiAttivitaSenzaLead_MostraLaSuaChiamata()
+        Avvia()
+        oBanco.Sql("INSERT INTO ATTPREVC (ap_codattp, ap_dataprev, ap_oggetto, ap_codlead, ap_codtaco, ap_codchia, ap_confermato) VALUES (31, ?, 'Telefonata', 0, 1, 8, 'S')", Date.Today)
+        oBanco.Sql("INSERT INTO ATTCONSC (ac_codattc, ac_codattp, ac_dataesec, ac_oggetto, ac_codlead, ac_codchia) VALUES (41, 31, ?, 'Telefonata', 0, 8)", New Date(2025, 3, 6))
+        For Each strLista As String In {"Attprevc", "Attconsc"}
+            Clic("tlbVis" & strLista)
+            Dim gr As Control = If(strLista = "Attprevc", frm.grAttp, frm.grAttc)
+            Dim grv As Object = If(strLista = "Attprevc", frm.grvAttp, frm.grvAttc)
+            Assert.Equal(2, Dati.Rows.Count)
+            For nRiga As Integer = 0 To 1
+                ClicRiga(gr, nRiga)
+                Clic("tlb" & strLista & "Imposta")
+                Dim strChiamata As String = NTSCStr(grv.NTSGetCurrentDataRow(If(strLista = "Attprevc", "ap_codchia", "ac_codchia")))
+                Assert.Equal("ID CHIAMATA --> '" & strChiamata & "'", frm.lbChiamata.Text)
+                Assert.Contains("Status: ", frm.edChiamata.Text)
+            Next
+        Next
+        NessunErrore()
     End Sub
 
     ' The user's gestures reach the console's handlers through the controls: a click on the toolbar entry

@@ -76,13 +76,20 @@ Public Class DialogLead
     Public Sub Orga_SalvaLeModifiche()
         Using b As New Banco
             Semina(b)
+            b.Sql("INSERT INTO TABCONT (tb_codcont, tb_descont) VALUES (3, 'Bianchi')")
             b.Avvia()
+            b.frmGser.oCleGser.bGesttabcont = True
             Dim f As FRMCSORGA = ApriOrga(b, False, 10)
             Scrivi(f.edTelef, "035 222")
             f.tlbSalva_ItemClick(Nothing, Nothing)
             Assert.Equal("035 222", NTSCStr(Contatto(b, 10)!og_telef))
             Assert.Equal("Bianchi", NTSCStr(Contatto(b, 10)!og_descont))
             Assert.Equal(1, b.Righe("SELECT * FROM ACTLOG WHERE al_tabella = 'organig' AND al_tipo = 'M'").Rows.Count)
+            ' Only the contact code changes, and the user leaves its field before saving.
+            Scrivi(f.edCodcont, "3")
+            Vai(f.edTelef)
+            f.tlbSalva_ItemClick(Nothing, Nothing)
+            Assert.Equal(3, NTSCInt(Contatto(b, 10)!og_codcont))
         End Using
     End Sub
 

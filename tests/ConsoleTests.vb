@@ -1,8 +1,8 @@
 Imports System.IO
 
 ''' <summary>
-''' The jobs of the console FRMCSGSER (inventory jobs-gser.md, J1…J62), one test each, started as Sub Main
-''' starts it, on rows the test inserts; then the rules the jobs rest on.
+''' The jobs of the console FRMCSGSER, one test each, started as Sub Main starts it, on rows the test
+''' inserts; then the rules the jobs rest on.
 ''' </summary>
 Public Class ConsoleTests
     Implements IDisposable
@@ -109,7 +109,7 @@ Public Class ConsoleTests
 #Region "A. Apertura e chiusura"
 
     <Fact>
-    Public Sub J01_LaConsoleSiApreVuotaEConLaMappaNascosta()
+    Public Sub LaConsoleSiApreVuotaEConLaMappaNascosta()
         Avvia()
         Assert.False(frm.pnGrid.Visible)
         Assert.False(frm.tlbFiltri.Enabled)
@@ -119,7 +119,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J02_LaChiusuraSalvaIFiltriCheLaRiaperturaRilegge()
+    Public Sub LaChiusuraSalvaIFiltriCheLaRiaperturaRilegge()
         Avvia()
         frm.oCleGser.strSleaFiltroDescr1 = "Rossi"
         frm.oCleGser.bSnncFiltroApcommS = False
@@ -132,7 +132,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J03_NonModaleLaListaNonSiAggiorna()
+    Public Sub NonModaleLaListaNonSiAggiorna()
         Avvia()
         Clic("tlbVisChiamate")
         frm.tlbNoModal.Checked = True
@@ -145,7 +145,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J04_GuidaChiedeLAiutoDellaConsole()
+    Public Sub GuidaChiedeLAiutoDellaConsole()
         ' The item presses F1, the help of the host, which is not part of this program.
         Avvia()
         Assert.Equal("Help FRMCSGSER", ClicVoce(frm.tlbGuida))
@@ -153,7 +153,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J05_EsciChiudeESalva()
+    Public Sub EsciChiudeESalva()
         Avvia()
         Clic("tlbEsci")
         Assert.True(frm.IsDisposed OrElse Not frm.Visible)
@@ -165,7 +165,7 @@ Public Class ConsoleTests
 #Region "B. Liste e filtri"
 
     <Fact>
-    Public Sub J06_ListaLead()
+    Public Sub ListaLead()
         Avvia()
         Clic("tlbVisLead")
         Assert.True(frm.grLead.Visible)
@@ -176,7 +176,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J07_ListaChiamateColorataPerPriorita()
+    Public Sub ListaChiamateColorataPerPriorita()
         Avvia()
         Clic("tlbVisChiamate")
         Assert.True(frm.grChia.Visible)
@@ -186,7 +186,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J08_ListaChiamateConAttivita()
+    Public Sub ListaChiamateConAttivita()
         Avvia()
         Clic("tlbVisChiamateAtt")
         Assert.True(frm.grChi1.Visible)
@@ -196,7 +196,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J09_ListaAttivitaDaSvolgereColorataPerScadenza()
+    Public Sub ListaAttivitaDaSvolgereColorataPerScadenza()
         Avvia()
         Clic("tlbVisAttprevc")
         Assert.True(frm.grAttp.Visible)
@@ -206,7 +206,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J10_ListaAttivitaEseguite()
+    Public Sub ListaAttivitaEseguite()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.True(frm.grAttc.Visible)
@@ -215,7 +215,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J11_ListaOfferte()
+    Public Sub ListaOfferte()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.True(frm.grToff.Visible)
@@ -224,7 +224,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J12_FiltriApreIlFiltroDellaListaERicarica()
+    Public Sub FiltriApreIlFiltroDellaListaERicarica()
         ' The list narrows under its current row (the second) and keeps working after.
         Avvia()
         Clic("tlbVisChiamate")
@@ -247,7 +247,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J13_ChiamateDelLeadDellaRiga()
+    Public Sub ChiamateDelLeadDellaRiga()
         Avvia()
         frm.oCleGser.bSaltaFinestraFiltri = True
         Clic("tlbVisAttconsc")
@@ -259,7 +259,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J14_AttivitaDaSvolgereDelLeadEChiamataDellOfferta()
+    Public Sub AttivitaDaSvolgereDelLeadEChiamataDellOfferta()
         Avvia()
         oBanco.Sql("INSERT INTO ATTPREVC (ap_codattp, ap_dataprev, ap_codlead, ap_codchia) VALUES (31, ?, 2, 8)", Date.Today)
         frm.oCleGser.bSaltaFinestraFiltri = True
@@ -271,7 +271,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J15_AttivitaEseguiteDelLeadDellaChiamata()
+    Public Sub AttivitaEseguiteDelLeadDellaChiamata()
         Avvia()
         oBanco.Sql("INSERT INTO ATTCONSC (ac_codattc, ac_dataesec, ac_codlead, ac_codchia) VALUES (41, ?, 2, 8)", Date.Today)
         frm.oCleGser.bSaltaFinestraFiltri = True
@@ -283,7 +283,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J16_OfferteDelLeadSenzaOfferteLoDice()
+    Public Sub OfferteDelLeadSenzaOfferteLoDice()
         Avvia()
         frm.oCleGser.bSaltaFinestraFiltri = True
         oBanco.Sql("UPDATE ATTCONSC SET ac_codlead = 2, ac_codchia = 8")
@@ -294,7 +294,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J17_ListaLeadDaUnMenuConIlSuoFiltro()
+    Public Sub ListaLeadDaUnMenuConIlSuoFiltro()
         Avvia()
         Dim bFiltro As Boolean = False
         Rispondi(Of FRMCSSLEA)(Sub(d)
@@ -309,7 +309,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J18_OfferteAperteDelLeadAttivo()
+    Public Sub OfferteAperteDelLeadAttivo()
         Avvia()
         oBanco.Sql("INSERT INTO TESTOFF (td_anno, td_serie, td_numord, td_datord, td_datscad, td_codlead, td_chiuso) VALUES (2025, 'A', 16, ?, ?, 1, 'S')", Date.Today, Date.Today.AddMonths(2))
         oBanco.Sql("INSERT INTO TESTOFF (td_anno, td_serie, td_numord, td_datord, td_datscad, td_codlead) VALUES (2025, 'A', 17, ?, ?, 2)", Date.Today, Date.Today.AddMonths(2))
@@ -327,7 +327,7 @@ Public Class ConsoleTests
 #Region "C. Lead e chiamata attivi"
 
     <Fact>
-    Public Sub J19_ImpostaLeadAttivo()
+    Public Sub ImpostaLeadAttivo()
         Avvia()
         Clic("tlbVisLead")
         Clic("tlbLeadImposta")
@@ -339,7 +339,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J20_ImpostaLeadEChiamataDaUnAttivitaEseguita()
+    Public Sub ImpostaLeadEChiamataDaUnAttivitaEseguita()
         Avvia()
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
@@ -352,7 +352,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J21_AzzeraFiltroLeadLasciaLaChiamata()
+    Public Sub AzzeraFiltroLeadLasciaLaChiamata()
         Avvia()
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
@@ -364,7 +364,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J22_AzzeraFiltroChiamataLasciaIlLead()
+    Public Sub AzzeraFiltroChiamataLasciaIlLead()
         Avvia()
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
@@ -380,7 +380,7 @@ Public Class ConsoleTests
 #Region "D. Apertura in modifica"
 
     <Fact>
-    Public Sub J23_ApriLeadAttivo()
+    Public Sub ApriLeadAttivo()
         Avvia()
         Clic("tlbVisLead")
         Clic("tlbLeadImposta")
@@ -388,7 +388,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J24_ApriChiamataAttiva()
+    Public Sub ApriChiamataAttiva()
         Avvia()
         Clic("tlbVisAttconsc")
         Clic("tlbAttconscImposta")
@@ -399,7 +399,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J25_InvioSullaListaLeadApreLaRiga()
+    Public Sub InvioSullaListaLeadApreLaRiga()
         Avvia()
         Clic("tlbVisLead")
         Dim eGiu As New KeyEventArgs(Keys.Down), eInvio As New KeyEventArgs(Keys.Enter)
@@ -410,7 +410,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J26_DoppioClicSullaChiamataLaApre()
+    Public Sub DoppioClicSullaChiamataLaApre()
         Avvia()
         Clic("tlbVisChiamateAtt")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI APRI;000000000;000000007;000000000;000000000;",
@@ -418,14 +418,14 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J27_ApriAttivitaDellaChiamataConAttivita()
+    Public Sub ApriAttivitaDellaChiamataConAttivita()
         Avvia()
         Clic("tlbVisChiamateAtt")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI APAP;000000000;000000007;000000030;000000000;", Lancio("tlbChiamataApriAttprevc"))
     End Sub
 
     <Fact>
-    Public Sub J28_DoppioClicSullAttivitaDaSvolgereLaApre()
+    Public Sub DoppioClicSullAttivitaDaSvolgereLaApre()
         Avvia()
         Clic("tlbVisAttprevc")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI APAP;000000000;000000007;000000030;000000000;",
@@ -433,14 +433,14 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J29_ApriAttivitaEseguita()
+    Public Sub ApriAttivitaEseguita()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI APAC;000000000;000000007;000000000;000000040;", Lancio("tlbAttconscApriAttconsc"))
     End Sub
 
     <Fact>
-    Public Sub J30_ApriOfferta()
+    Public Sub ApriOfferta()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BSCRGSOF CLSCRGSOF APRI;2025;A;000000015;000000001;", Lancio("tlbOffertaApriOfferta"))
@@ -451,13 +451,13 @@ Public Class ConsoleTests
 #Region "E. Nuovi"
 
     <Fact>
-    Public Sub J31_NuovoLead()
+    Public Sub NuovoLead()
         Avvia()
         Assert.Equal("RunChild SytaVan FRMCRLEAD NUOV;0", Lancio("tlbNuovoLead"))
     End Sub
 
     <Fact>
-    Public Sub J32_NuovaChiamataVuoleUnLeadAttivo()
+    Public Sub NuovaChiamataVuoleUnLeadAttivo()
         Avvia()
         Assert.Equal("", Lancio("tlbNuovaChiamata"))
         Assert.Contains(oBanco.Messaggi, Function(s) s.StartsWith("Indicare un filtro Lead valido"))
@@ -467,7 +467,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J33_NuovaAttivitaDaSvolgereDallOfferta()
+    Public Sub NuovaAttivitaDaSvolgereDallOfferta()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI NUAP;000000000;000000007;000000000;000000000;", Lancio("tlbOffertaNuovaAttprevc"))
@@ -475,21 +475,21 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J34_NuovaAttivitaEseguitaDallAttivitaEseguita()
+    Public Sub NuovaAttivitaEseguitaDallAttivitaEseguita()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI NUAC;000000000;000000007;000000000;000000000;", Lancio("tlbAttconscNuovaAttconsc"))
     End Sub
 
     <Fact>
-    Public Sub J35_EseguiAttivitaDaSvolgere()
+    Public Sub EseguiAttivitaDaSvolgere()
         Avvia()
         Clic("tlbVisAttprevc")
         Assert.Equal("RunChild BSCSGCHI CLSCSGCHI NUEV;000000000;000000007;000000030;000000000;", Lancio("tlbAttprevcEsegui"))
     End Sub
 
     <Fact>
-    Public Sub J36_NuovaOffertaSullaListaAttivitaEseguite()
+    Public Sub NuovaOffertaSullaListaAttivitaEseguite()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.Equal("RunChild BSCRGSOF CLSCRGSOF NUOV;000000000;000000001;000000000;000000000;000000007;000000030;", Lancio("tlbNuovaOfferta"))
@@ -500,7 +500,7 @@ Public Class ConsoleTests
 #Region "F. G. Chiamate e attività da svolgere"
 
     <Fact>
-    Public Sub J37_AssegnaOperatoreAllaChiamata()
+    Public Sub AssegnaOperatoreAllaChiamata()
         Avvia()
         Clic("tlbVisChiamate")
         Rispondi(Of FRMZOOM)(Sub(z) z.cmdOk.PerformClick())
@@ -516,7 +516,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J38_ChiudiChiamata()
+    Public Sub ChiudiChiamata()
         Avvia()
         oBanco.Sql("UPDATE ATTPREVC SET ap_flevas = 'S'")
         Clic("tlbVisChiamate")
@@ -531,7 +531,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J39_SelezionaEDeselezionaTutte()
+    Public Sub SelezionaEDeselezionaTutte()
         Avvia()
         Clic("tlbVisChiamate")
         Clic("tlbChiamataSellAll")
@@ -541,7 +541,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J40_CancellaLeChiamateSelezionateCancellabili()
+    Public Sub CancellaLeChiamateSelezionateCancellabili()
         Avvia()
         Clic("tlbVisChiamate")
         Clic("tlbChiamataSellAll")
@@ -552,7 +552,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J41_AssegnaOperatoreAllAttivita()
+    Public Sub AssegnaOperatoreAllAttivita()
         Avvia()
         Clic("tlbVisAttprevc")
         Rispondi(Of FRMZOOM)(Sub(z) z.cmdOk.PerformClick())
@@ -566,7 +566,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J42_PianificaAttivitaERicarica()
+    Public Sub PianificaAttivitaERicarica()
         Avvia()
         Clic("tlbVisAttprevc")
         Rispondi(Of FRMCSPIAN)(Sub(d)
@@ -585,28 +585,28 @@ Public Class ConsoleTests
 #Region "H. Oggetti collegati e programmi esterni"
 
     <Fact>
-    Public Sub J43_OggettiDelLead()
+    Public Sub OggettiDelLead()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.Equal("RunChild BS__AOLE CLS__AOLE APRI§R§0§1", Lancio("tlbAttconscOleLead"))
     End Sub
 
     <Fact>
-    Public Sub J44_OggettiDellaChiamata()
+    Public Sub OggettiDellaChiamata()
         Avvia()
         Clic("tlbVisAttconsc")
         Assert.Equal("RunChild BS__AOLE CLS__AOLE APRI§Y§0§1001§1§7", Lancio("tlbAttconscOleChiamate"))
     End Sub
 
     <Fact>
-    Public Sub J45_OggettiDellOfferta()
+    Public Sub OggettiDellOfferta()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BS__AOLE CLS__AOLE APRI§!§0§1001§1§!§2025§A§15§1", Lancio("tlbOffertaOle"))
     End Sub
 
     <Fact>
-    Public Sub J46_LocalizzaIlLeadAttivo()
+    Public Sub LocalizzaIlLeadAttivo()
         Avvia()
         Clic("tlbVisLead")
         Clic("tlbLeadImposta")
@@ -614,7 +614,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J47_LocalizzaTuttiILeadDellaLista()
+    Public Sub LocalizzaTuttiILeadDellaLista()
         Avvia()
         Clic("tlbVisLead")
         ClicRiga(frm.grLead, 1)
@@ -622,7 +622,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J48_SkypeAlLeadDellaRiga()
+    Public Sub SkypeAlLeadDellaRiga()
         Avvia()
         Clic("tlbVisChiamate")
         ClicRiga(frm.grChia, 1)
@@ -630,28 +630,28 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J49_ContrattiDelCliente()
+    Public Sub ContrattiDelCliente()
         Avvia()
         Clic("tlbVisLead")
         Assert.Equal("RunChild BSCSSTAA CLSCSSTAA APRI;CONTRATTI;1001", Lancio("tlbContratti"))
     End Sub
 
     <Fact>
-    Public Sub J50_MatricoleDelCliente()
+    Public Sub MatricoleDelCliente()
         Avvia()
         Clic("tlbVisLead")
         Assert.Equal("RunChild BSCSAMAT CLSCSAMAT APRI;CONTO;1001", Lancio("tlbMatricole"))
     End Sub
 
     <Fact>
-    Public Sub J51_DatiAssistenzaDelCliente()
+    Public Sub DatiAssistenzaDelCliente()
         Avvia()
         Clic("tlbVisLead")
         Assert.Equal("RunChild BSCSSTAA CLSCSSTAA APRI;ASSISTENZA;1001", Lancio("tlbLeadDatiAssistenza"))
     End Sub
 
     <Fact>
-    Public Sub J52_DatiGestionaliDelClienteDelLeadAttivo()
+    Public Sub DatiGestionaliDelClienteDelLeadAttivo()
         Avvia()
         Clic("tlbVisLead")
         Clic("tlbLeadImposta")
@@ -659,14 +659,14 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J53_DocumentoDellOfferta()
+    Public Sub DocumentoDellOfferta()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BSCRGSOF CLSCRGSOF DOCU;2025;A;000000015;000000001;", Lancio("tlbOffertaDocumento"))
     End Sub
 
     <Fact>
-    Public Sub J54_FlussoDocumentaleDellOfferta()
+    Public Sub FlussoDocumentaleDellOfferta()
         Avvia()
         Clic("tlbVisOfferte")
         Assert.Equal("RunChild BSCRGSOF CLSCRGSOF FLUS;2025;A;000000015;000000001;", Lancio("tlbOffertaFlusso"))
@@ -677,14 +677,14 @@ Public Class ConsoleTests
 #Region "I. Agenda e mappa (dietro la licenza: i gestori chiamati direttamente)"
 
     <Fact>
-    Public Sub J55_AgendaDeiTecnici()
+    Public Sub AgendaDeiTecnici()
         Avvia()
         Dim lsOperatori As ListBox = frm.cePlan.Controls.OfType(Of ListBox).Single
         Assert.Equal({"admin – Tecnico Uno"}, lsOperatori.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
     End Sub
 
     <Fact>
-    Public Sub J56_AggiornaMappa()
+    Public Sub AggiornaMappa()
         Avvia()
         Mappa()
         frm.cmdAggMappa_Click(frm.cmdAggMappa, EventArgs.Empty)
@@ -694,7 +694,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J57_FiltroLeadDellaMappa()
+    Public Sub FiltroLeadDellaMappa()
         Avvia()
         Rispondi(Of FRMZOOM)(Sub(z)
                                         z.grRighe.ClearSelection()
@@ -706,7 +706,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J58_FiltroAttivitaDellaMappa()
+    Public Sub FiltroAttivitaDellaMappa()
         Avvia()
         Rispondi(Of FRMCSSATP)(Sub(d)
                                           d.ckStatusD.Checked = False
@@ -717,7 +717,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J59_PosizioneDeiTecnici()
+    Public Sub PosizioneDeiTecnici()
         Avvia()
         Mappa()
         frm.tsGser.SelectedTabPage = frm.NtsTabPage3
@@ -727,7 +727,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J60_CaricoDeiTecniciNelGiorno()
+    Public Sub CaricoDeiTecniciNelGiorno()
         Avvia()
         Mappa()
         oBanco.Sql("UPDATE ATTPREVC SET ap_opinc = 20, ap_dataprev = ?", Date.Today.AddDays(1))
@@ -736,7 +736,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J61_ClicSullaMappaSelezionaLAttivita()
+    Public Sub ClicSullaMappaSelezionaLAttivita()
         Avvia()
         Mappa()
         oBanco.Sql("INSERT INTO ATTPREVC (ap_codattp, ap_dataprev, ap_codlead, ap_codchia, ap_confermato) VALUES (31, ?, 2, 8, 'S')", Date.Today)
@@ -747,7 +747,7 @@ Public Class ConsoleTests
     End Sub
 
     <Fact>
-    Public Sub J62_ApriAttivitaDallaListaDellaMappa()
+    Public Sub ApriAttivitaDallaListaDellaMappa()
         Avvia()
         Mappa()
         frm.cmdAggMappa_Click(frm.cmdAggMappa, EventArgs.Empty)

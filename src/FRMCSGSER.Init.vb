@@ -62,7 +62,7 @@ Partial Public Class FRMCSGSER
     Public WithEvents tlbDatiCliente As NTSBarButtonItem
 #End Region
 
-#Region " Windows Form Designer generated code "
+#Region " Init "
 
     ''' <summary>
     ''' Sets up the form and its service entity. Returns False if the entity cannot be created or

@@ -14,7 +14,7 @@ Partial Public Class FRMCSGSER
 
 #End Region
 
-#Region " Autocodifica"
+#Region " Menu Chiamata e Attività da svolgere "
 
 
   ''' <summary>

@@ -6,7 +6,7 @@ Partial Public Class FRMCSORGA
     Inherits FRM__CHIL
 
 
-#Region " Codice generato da Progettazione Windows Form "
+#Region " InitControls "
 
     Overridable Sub InitControls()
         '------------------------------------------------------------

@@ -7,7 +7,7 @@ Imports SytaVan.CLE__APP
 Partial Public Class FRMCSSATC
     Inherits FRM__CHIL
 
-#Region " Windows Form Designer generated code "
+#Region " InitControls "
 
     Public Overridable Sub InitControls()
         InitControlsBeginEndInit(Me, False)
